@@ -1,0 +1,53 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ToolStripContainer1 As System.Windows.Forms.ToolStripContainer
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
+    Friend WithEvents listMarca As System.Windows.Forms.ListBox
+    Friend WithEvents listGenere As System.Windows.Forms.ListBox
+    Friend WithEvents SplitContainer3 As System.Windows.Forms.SplitContainer
+    Friend WithEvents data As System.Windows.Forms.DataGridView
+    Friend WithEvents txtCerca As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NuovaOrdinazioneToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SalvaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents EsportaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AnteprimaDiStampaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StampaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OttieniInformazioniToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GiudizioToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents EsciToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ModificaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImpostazioniToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents listFile As System.Windows.Forms.ListBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents NessunoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InsufficienteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SufficienteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BuonoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DiscretoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OttimoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblTot As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents SaveFile As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents lblBenvenuto As System.Windows.Forms.Label
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents menuTabella As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents menuLista As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents NuovaOrdinazioneToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EliminaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StampaToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OttieniInformazioniToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AzzeraToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GiudizioToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NessunoToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+End Class

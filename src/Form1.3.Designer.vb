@@ -1,0 +1,53 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents InsufficienteToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SufficienteToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DiscretoToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BuonoToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OttimoToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AggiungiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents listWeb As System.Windows.Forms.ListBox
+    Friend WithEvents Web As System.Windows.Forms.WebBrowser
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtDescrizione As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Print As System.Windows.Forms.PrintDialog
+    Friend WithEvents lblSpesa As System.Windows.Forms.Label
+    Friend WithEvents Timer As System.Windows.Forms.Timer
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents InviaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtIndirizzo As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents go As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ContattiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents InformazioniToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents infodata As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStrip2 As System.Windows.Forms.ToolStrip
+    Friend WithEvents NuovoToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ApriToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SalvaToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents StampaToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TagliaToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents datacliente As System.Windows.Forms.DataGridView
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents OttieniInformazioniToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EliminaDallaListaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ModificaQuantitàDaAcquistareToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents saparatore As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents AnteprimaDiStampaToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtTotspesa As System.Windows.Forms.TextBox
+    Friend WithEvents lblinfospesa As System.Windows.Forms.Label
+End Class

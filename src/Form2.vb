@@ -1,0 +1,255 @@
+Imports System.Windows.Forms.DataGridView
+Public Class Form2
+    ''' <summary>
+    ''' Quantity of the last addition, so undo subtracts exactly that amount even if numQuantità
+    ''' changes afterwards.
+    ''' </summary>
+    Dim qntiniziale As Integer
+    Dim index As Integer = 0
+    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        index = indiceProdotto
+
+        ' An index of -1 means no product row is selected, so the window closes before any cell is
+        ' read.
+        If index = -1 Then
+
+            Me.Close()
+            Exit Sub
+
+        End If
+
+        btmAnn.Text = "&Annulla"
+        Dim x As Short
+
+        cmbList.Items.Clear()
+
+        For x = 0 To Form1.listFile.Items.Count - 1
+
+            cmbList.Items.Add(Form1.listFile.Items(x))
+
+        Next
+        aggiorna(swich)
+
+        If last <> -1 Then
+
+            ' last is the position in cmbList of the order used last; with -1 the first order is
+            ' chosen, and an empty list disables adding and undoing.
+            cmbList.Text = cmbList.Items(last).ToString
+
+        Else
+
+            Try
+
+                cmbList.Text = cmbList.Items(0).ToString
+
+            Catch
+
+                cmbList.Enabled = False
+
+                btmAnn.Enabled = False
+                Button1.Enabled = False
+
+            End Try
+
+
+        End If
+
+    End Sub
+
+    Private Sub btmSucc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btmSucc.Click
+        Form1.data.Rows.Item(index).Selected = False
+        index = index + 1
+
+        Try
+
+            ' Reading a cell of the next row throws past the last row; the catch then steps back
+            ' and restores the selection.
+            Dim u As Object = Form1.data.Rows.Item(index).Cells.Item(2).Value
+
+        Catch
+
+            index = index - 1
+            Form1.data.Rows.Item(index).Selected = True
+            Exit Sub
+
+        End Try
+
+        Form1.data.Rows.Item(index).Selected = True
+        aggiorna(swich)
+
+    End Sub
+
+    Private Sub aggiorna(ByVal flat As Boolean)
+
+        Dim indice As Integer = 1
+
+        Dim w As DataGridViewCellCollection = Form1.data.Rows.Item(index).Cells
+
+        ' Setting the quantity back to 1 also raises ValueChanged, so the price is computed with 1
+        ' (e.g. 2.5 * 1 gives "2.5     per (1)").
+        numQuantità.Value = 1
+        lblPrezzoA.Text = w.Item(6).Value * numQuantità.Value & "     per (" & numQuantità.Value & ")"
+
+        Me.Text = CStr(Form1.data.Rows.Item(index).Cells.Item(2).Value)
+
+        lblNome.Text = CStr(w.Item(2).Value)
+
+        lblNomeA.Text = CStr(w.Item(2).Value)
+        lblMarcaA.Text = CStr(w.Item(4).Value)
+
+        lblMarca.Text = CStr(w.Item(4).Value)
+        lblMarca1.Text = CStr(w.Item(4).Value)
+        Try
+            lblPeso.Text = w.Item(3).Value & " g"
+        Catch
+        End Try
+
+        Try
+
+            lblGenere.Text = CStr(w.Item(5).Value)
+
+        Catch
+
+        End Try
+
+        Try
+
+            lblUltimo.Text = CStr(w.Item(9).Value)
+
+        Catch
+
+            lblUltimo.Text = ""
+
+        End Try
+
+        Try
+
+            lblGiudizio.Text = CStr(w.Item(7).Value)
+
+        Catch
+
+            lblGiudizio.Text = ""
+
+        End Try
+
+        w = Nothing
+
+        ' Undo is only enabled by an addition, so moving to another product cancels it.
+        btmAnn.Enabled = False
+
+    End Sub
+
+
+    Private Sub btmPre_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btmPre.Click
+
+        Form1.data.Rows.Item(index).Selected = False
+        index = index - 1
+
+        If index < 0 Then
+
+            index = 0
+
+        End If
+
+        aggiorna(swich)
+        Form1.data.Rows.Item(index).Selected = True
+
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim ww As DataGridViewCellCollection = Form1.data.Rows.Item(index).Cells
+        Dim strspeciale As String
+        Try
+            strspeciale = ww.Item(3).Value
+
+
+        Catch ex As Exception
+
+            strspeciale = ""
+
+        End Try
+
+        ' Cell order 1, 2, 3, 4, 5, 6, with the weight replaced by "" when cell 3 cannot be read
+        ' as text.
+        Dim listainefficiente() As String = {ww.Item(1).Value, ww.Item(2).Value, strspeciale, ww.Item(4).Value, ww.Item(5).Value, ww.Item(6).Value}
+        utente.aggiungiProdotto(cmbList.Text, listainefficiente, False, numQuantità.Value)
+
+        last = Nothing
+        ' IndexOf gives -1 when the typed order name is not in the list.
+        last = cmbList.Items.IndexOf(cmbList.Text)
+        Form1.txtTotspesa.Text = CStr(tot(last))
+        Form1.lblinfospesa.Text = "Nell'ordinazione " & cmbList.Text
+        Form1.Label8.Text = "il totale attualmente è:"
+
+        btmAnn.Enabled = True
+        strspeciale = _
+        "Aggiungo " & ww.Item(2).Value & "alla lista " & cmbList.Text & "!"
+
+        qntiniziale = numQuantità.Value
+
+        ww = Nothing
+        ToolTip1.InitialDelay = 100
+        ToolTip1.SetToolTip(Button1, "Aggiunto " & Me.Text & " alla lista " & cmbList.Text)
+        visualizza.Enabled = True
+    End Sub
+
+
+    Private Sub numQuantità_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numQuantità.ValueChanged
+
+        lblPrezzoA.Text = Form1.data.Rows.Item(index).Cells.Item(6).Value * numQuantità.Value & "     per (" & numQuantità.Value & ")"
+
+    End Sub
+
+    Private Sub btmOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btmOk.Click
+
+        Me.Close()
+
+        Form1.ProgressBar1.Value = 0
+
+    End Sub
+
+    Private Sub btmAnn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btmAnn.Click
+        Dim ww As DataGridViewCellCollection = Form1.data.Rows.Item(index).Cells
+
+        Dim strspeciale As String
+        Try
+            strspeciale = ww.Item(3).Value
+
+
+        Catch ex As Exception
+
+            strspeciale = ""
+
+        End Try
+        Dim listainefficiente() As String = {ww.Item(1).Value, ww.Item(2).Value, strspeciale, ww.Item(4).Value, ww.Item(5).Value, ww.Item(6).Value}
+
+        ' Undo adds the negative of the quantity last added.
+        utente.aggiungiProdotto(cmbList.Text, listainefficiente, False, -qntiniziale)
+
+        Dim x As Long = utente.trovaProdotto(cmbList.Text, ww.Item(1).Value)
+
+        ' When the quantity in column 6 reaches 0, the product is removed from the order.
+        If utente.GetTables(cmbList.Text).Rows.Item(x).Item(6) = 0 Then
+
+            utente.eliminaProdotto(cmbList.Text, ww.Item(1).Value)
+
+        End If
+
+        Form1.ProgressBar1.Value = 0
+
+        Form1.txtDescrizione.Text = "Done. Annullato l'aggiunta del prodotto " & ww.Item(2).Value & " all'ordinazione " & cmbList.Text & "."
+
+        ww = Nothing
+        btmAnn.Enabled = False
+        Form1.txtTotspesa.Text = CStr(tot(last))
+        Form1.lblinfospesa.Text = "Nell'ordinazione " & cmbList.Text
+        Form1.Label8.Text = "il totale attualmente è:"
+
+
+        ToolTip1.InitialDelay = 100
+        ToolTip1.SetToolTip(Button1, "Annullata l'aggiunta di  " & Me.Text & " alla lista " & cmbList.Text)
+        visualizza.Enabled = True
+
+
+    End Sub
+End Class
