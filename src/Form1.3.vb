@@ -42,7 +42,7 @@ Partial Public Class Form1
         End If
         Cursor = Cursors.WaitCursor
         Dim vuoto As String() = {"", "", "", ""}
-        utente.creaReport(listFile.Text, vuoto, tot.Item(indice))
+        utente.creaReport(listFile.Text, vuoto, tot(indice))
         Form8.ShowDialog()
         Cursor = Windows.Forms.Cursors.Default
     End Sub
@@ -67,7 +67,7 @@ Partial Public Class Form1
         Dim vuoto As String() = {"", "", "", ""}
         ' The table name comes from GetTables by position, not from listFile.Text, so table order
         ' must match list order.
-        utente.creaReport(utente.GetTables(indice).tableName, vuoto, tot.Item(indice))
+        utente.creaReport(utente.GetTables(indice).tableName, vuoto, tot(indice))
         ' Set before Form9 opens, so the flag is already in place while the dialog loads.
         reportUtenteProdotti = True
         Form9.ShowDialog()

@@ -23,10 +23,10 @@ Public Class Form10
         qntiniziale = numero.Value
         ' Index of the current order, used to read its running total from tot.
         last = CType(Form1.listFile.Items.IndexOf(Form1.listFile.Text), Short)
-        Form1.txtTotspesa.Text = tot.Item(last)
+        Form1.txtTotspesa.Text = tot(last)
         Form1.lblinfospesa.Text = "Nell'ordinazione " & Form1.listFile.Text
         Form1.Label8.Text = "il totale attualmente è:"
-        Form1.lblTot.Text = tot.Item(last)
+        Form1.lblTot.Text = tot(last)
         Module1.last = last
         Me.Close()
     End Sub

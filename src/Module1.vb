@@ -195,16 +195,19 @@ Module Module1
         End If
 
         ' Monthly allowance by age: 0 or 1 gives 45, up to 4 gives 62, up to 10 gives 94, above 10
-        ' gives 140. A negative age, from a birth date in the future, falls into the up-to-4 band.
+        ' gives 140 for a man and 99 for a woman. A negative age, from a birth date in the future,
+        ' falls into the up-to-4 band.
+        Dim importi() As Decimal = uomo
+        If setting.sesso = "Donna" Then importi = donna
         Select Case età
             Case 1, 0
-                totSpesa = uomo(0)
+                totSpesa = importi(0)
             Case Is <= 4
-                totSpesa = uomo(1)
+                totSpesa = importi(1)
             Case Is <= 10
-                totSpesa = uomo(2)
+                totSpesa = importi(2)
             Case Is > 10
-                totSpesa = uomo(3)
+                totSpesa = importi(3)
         End Select
 
     End Sub

@@ -52,7 +52,7 @@ Public Class localreport
         Me.Close()
     End Sub
 
-    Private Sub btmStampa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btmStampa.Click
+    Friend Sub btmStampa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btmStampa.Click
         Me.Cursor = Cursors.WaitCursor
         Dim quali As DialogResult = Form1.Print.ShowDialog()
         If quali = Windows.Forms.DialogResult.OK Then
