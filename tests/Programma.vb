@@ -1,0 +1,145 @@
+Imports System.Diagnostics
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' Runs the program's code as the program joins it: on one UI thread (My.Forms keeps one default
+''' instance per thread), with the catalogue stand-in on loopback and its files in a folder of its own.
+''' Dialogs and message boxes are answered by steps that a timer runs while they are open.
+''' </summary>
+Public Module Programma
+    Private ui As Thread
+    Private invoker As Control
+    Private ReadOnly passi As New Queue(Of KeyValuePair(Of Func(Of Boolean), Action))
+    Public ReadOnly Messaggi As New List(Of String)
+    Private catalogo As Process
+
+    ''' <summary>The program's default form instances (My.Forms) on the UI thread.</summary>
+    Friend ReadOnly Property Forms As Global.Celiachia.My.MyProject.MyForms
+        Get
+            Return Global.Celiachia.My.MyProject.Forms
+        End Get
+    End Property
+
+    Private Sub Prepara()
+        Dim porta As Integer = PortaLibera()
+        Dim cartella As String = AppDomain.CurrentDomain.BaseDirectory
+        catalogo = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(cartella, "Catalogo.exe") & """ " & porta) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        catalogo.StandardOutput.ReadLine()
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() catalogo.Kill()
+        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & porta)
+        Dim pronto As New ManualResetEvent(False)
+        ui = New Thread(Sub()
+                            invoker = New Control()
+                            invoker.CreateControl()
+                            Dim h = invoker.Handle
+                            Dim timer As New System.Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
+                            AddHandler timer.Tick, AddressOf Passo
+                            pronto.Set()
+                            Application.Run()
+                        End Sub)
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.IsBackground = True
+        ui.Start()
+        pronto.WaitOne()
+    End Sub
+
+    Public Function PortaLibera() As Integer
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        PortaLibera = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+    End Function
+
+    ''' <summary>Runs azione on the UI thread; every step queued meanwhile must have run.</summary>
+    Public Sub Esegui(ByVal azione As Action)
+        SyncLock passi
+            If ui Is Nothing Then Prepara()
+        End SyncLock
+        Dim errore As Exception = Nothing
+        invoker.Invoke(New Action(Sub()
+                                      Try
+                                          azione()
+                                          Attendi(Function() passi.Count = 0)
+                                      Catch ex As Exception
+                                          errore = ex
+                                      Finally
+                                          passi.Clear()
+                                      End Try
+                                  End Sub))
+        If errore IsNot Nothing Then Throw New Exception(errore.Message, errore)
+    End Sub
+
+    Private Sub Passo(ByVal sender As Object, ByVal e As EventArgs)
+        If passi.Count > 0 AndAlso passi.Peek().Key.Invoke() Then passi.Dequeue().Value.Invoke()
+    End Sub
+
+    ''' <summary>Once condizione holds (a dialog is open), azione runs.</summary>
+    Public Sub Quando(ByVal condizione As Func(Of Boolean), ByVal azione As Action)
+        passi.Enqueue(New KeyValuePair(Of Func(Of Boolean), Action)(condizione, azione))
+    End Sub
+
+    Public Sub Quando(ByVal dialogo As Form, ByVal azione As Action)
+        Quando(Function() dialogo.Visible, azione)
+    End Sub
+
+    ''' <summary>The next message box is read into Messaggi and answered with risposta.</summary>
+    Public Sub Rispondi(Optional ByVal risposta As DialogResult = DialogResult.OK)
+        Dim box As Form = Nothing
+        Quando(Function()
+                   box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
+                   Return box IsNot Nothing
+               End Function,
+               Sub()
+                   Messaggi.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
+                   box.DialogResult = risposta
+               End Sub)
+    End Sub
+
+    ''' <summary>A common dialog of Mono's (print, save) is answered by clicking its button.</summary>
+    Public Sub Premi(ByVal dialogo As CommonDialog, ByVal pulsante As String, Optional ByVal prima As Action = Nothing)
+        Dim campo = Function(nome As String, tipo As Type) tipo.GetField(nome, BindingFlags.NonPublic Or BindingFlags.Instance)
+        Quando(Function()
+                   Dim f = CType(campo("form", GetType(CommonDialog)).GetValue(dialogo), Form)
+                   Return f IsNot Nothing AndAlso f.Visible
+               End Function,
+               Sub()
+                   If prima IsNot Nothing Then prima()
+                   Dim tipo = dialogo.GetType()
+                   Do While campo(pulsante, tipo) Is Nothing
+                       tipo = tipo.BaseType
+                   Loop
+                   CType(campo(pulsante, tipo).GetValue(dialogo), Button).PerformClick()
+               End Sub)
+    End Sub
+
+    ''' <summary>Pumps messages until condizione holds, at most ten seconds.</summary>
+    Public Sub Attendi(ByVal condizione As Func(Of Boolean))
+        Dim fine = Date.Now.AddSeconds(10)
+        Do Until condizione() OrElse Date.Now > fine
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+        If Not condizione() Then Throw New TimeoutException("Nessun passo dopo 10 secondi")
+    End Sub
+
+    ''' <summary>
+    ''' Starts the program in a new folder as SplashScreen1 does. With a user, setting.xml is
+    ''' written first, so Form1 opens with the catalogue; without, Form6 opens.
+    ''' </summary>
+    Public Sub Avvia(Optional ByVal nome As String = "Mario", Optional ByVal sesso As String = "Uomo", Optional ByVal nascita As Date = #3/10/1980#, Optional ByVal cartella As String = Nothing)
+        If Forms.Form1 IsNot Nothing AndAlso Forms.Form1.Visible Then Forms.Form1.Hide()
+        Forms.Form1 = Nothing
+        Environment.CurrentDirectory = If(cartella, Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "celiachia-" & Guid.NewGuid().ToString("N"))).FullName)
+        setting = New Settaggi
+        If nome IsNot Nothing And cartella Is Nothing Then
+            setting = New Settaggi With {.nome = nome, .cognome = "Rossi", .sesso = sesso, .data = nascita, .posta = True, .indirizzo = "mario@example.org"}
+            esistesettaggi()
+            scrivisettaggi()
+        End If
+        Forms.SplashScreen1.Show()
+        Attendi(Function() Not Forms.SplashScreen1.Visible)
+    End Sub
+End Module
