@@ -95,17 +95,22 @@ Partial Public Class Form1
 #Region "Barra di Ricerca Listbox dei generi e marche"
 
     Private Sub visualizzaGenere(ByVal str As String)
+        ' The genre chosen before stays chosen in the filtered list, as the click handlers read it.
+        Dim scelto As String = listGenere.Text
         ' Doubling single quotes keeps the value a valid literal inside the filter expression.
         str = str.Replace("'", "''")
         ' Both list sources read Genere_Marca. With "(..Tutti..)" only the rows whose Marca column
         ' holds that literal remain.
         sourceGenere.Filter = "Marca = '" & str & "'"
         sourceGenere.Sort = "Genere"
+        listGenere.SelectedIndex = listGenere.FindStringExact(scelto)
     End Sub
 
     Private Sub visualizzaMarca(ByVal str As String)
+        Dim scelto As String = listMarca.Text
         sourceMarca.Filter = "Genere = '" & str & "'"
         sourceMarca.Sort = "Marca"
+        listMarca.SelectedIndex = listMarca.FindStringExact(scelto)
     End Sub
 
     Private Sub listGenere_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listGenere.Click

@@ -62,18 +62,47 @@ Public Module Programma
         invoker.Invoke(New Action(Sub()
                                       Try
                                           azione()
-                                          Attendi(Function() passi.Count = 0)
+                                          Attendi(Function() passi.Count = 0 And inCorso = 0)
+                                          If erroreDelPasso IsNot Nothing Then Throw erroreDelPasso
                                       Catch ex As Exception
                                           errore = ex
                                       Finally
                                           passi.Clear()
+                                          erroreDelPasso = Nothing
                                       End Try
                                   End Sub))
         If errore IsNot Nothing Then Throw New Exception(errore.Message, errore)
     End Sub
 
+    Private attesa As Date = Date.MaxValue
+    Private inCorso As Integer
+    Private erroreDelPasso As Exception
+
+    ''' <summary>Runs the first step once it can; after 15 seconds the open dialogs are closed, so a test fails instead of hanging.</summary>
     Private Sub Passo(ByVal sender As Object, ByVal e As EventArgs)
-        If passi.Count > 0 AndAlso passi.Peek().Key.Invoke() Then passi.Dequeue().Value.Invoke()
+        If passi.Count = 0 Then
+            attesa = Date.MaxValue
+        ElseIf passi.Peek().Key.Invoke() Then
+            attesa = Date.MaxValue
+            ' Run after the tick, so that a dialog the step opens still gets its own steps.
+            Dim azione = passi.Dequeue().Value
+            inCorso += 1
+            invoker.BeginInvoke(New Action(Sub()
+                                               Try
+                                                   azione()
+                                               Catch ex As Exception
+                                                   erroreDelPasso = ex
+                                               Finally
+                                                   inCorso -= 1
+                                               End Try
+                                           End Sub))
+        ElseIf attesa = Date.MaxValue Then
+            attesa = Date.Now.AddSeconds(15)
+        ElseIf Date.Now > attesa Then
+            For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                f.DialogResult = DialogResult.Abort
+            Next
+        End If
     End Sub
 
     ''' <summary>Once condizione holds (a dialog is open), azione runs.</summary>
@@ -141,5 +170,23 @@ Public Module Programma
         End If
         Forms.SplashScreen1.Show()
         Attendi(Function() Not Forms.SplashScreen1.Visible)
+    End Sub
+End Module
+
+''' <summary>Mouse and click events raised on the program's controls as a user's would be.</summary>
+Public Module Mouse
+    Private Sub Evento(ByVal controllo As Control, ByVal metodo As String, ByVal argomento As EventArgs)
+        GetType(Control).GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(controllo, {argomento})
+    End Sub
+
+    Public Sub Clic(ByVal controllo As Control)
+        Evento(controllo, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>A click on a cell of the grid: it becomes the current cell, then the grid gets the mouse click.</summary>
+    Public Sub ClicCella(ByVal griglia As DataGridView, ByVal riga As Integer, Optional ByVal doppio As Boolean = False)
+        griglia.CurrentCell = griglia.Rows(riga).Cells(2)
+        Dim r = griglia.GetCellDisplayRectangle(2, riga, False)
+        Evento(griglia, If(doppio, "OnMouseDoubleClick", "OnMouseClick"), New MouseEventArgs(MouseButtons.Left, If(doppio, 2, 1), r.X + r.Width \ 2, r.Y + r.Height \ 2, 0))
     End Sub
 End Module
