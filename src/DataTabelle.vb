@@ -425,7 +425,10 @@ Public Class DataTabelle
     End Function
 
     Public Sub leggereFileXML(ByVal file As String)
-        data.ReadXml(file)
+        ' Read through a stream: as a URI, a backslash in the name would be taken for a folder.
+        Using lettore As New StreamReader(file)
+            data.ReadXml(lettore)
+        End Using
     End Sub
 
 #End Region

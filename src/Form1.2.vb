@@ -295,6 +295,9 @@ Partial Public Class Form1
         rdBtmProdotti.ClearSelected()
         ' Trova la posizione della tabella all'interno del dataset
         sourceUtente.DataMember = utente.GetTables(i).TableName
+        ' The grid makes the columns of the list's table when its data source is set again.
+        datacliente.DataSource = Nothing
+        datacliente.DataSource = sourceUtente
 
         sourceUtente.Sort = "Genere"
         lblTot.Text = tot(i)

@@ -1,3 +1,4 @@
+<Collection("Programma")>
 Public Class AvvioTests
 
     <Fact>

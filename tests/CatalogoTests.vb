@@ -1,3 +1,4 @@
+<Collection("Programma")>
 Public Class CatalogoTests
 
     Private Function Prodotti() As String()

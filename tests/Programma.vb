@@ -4,6 +4,9 @@ Imports System.Net.Sockets
 Imports System.Reflection
 Imports System.Threading
 
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+
 ''' <summary>
 ''' Runs the program's code as the program joins it: on one UI thread (My.Forms keeps one default
 ''' instance per thread), with the catalogue stand-in on loopback and its files in a folder of its own.
@@ -28,7 +31,6 @@ Public Module Programma
         Dim cartella As String = AppDomain.CurrentDomain.BaseDirectory
         catalogo = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(cartella, "Catalogo.exe") & """ " & porta) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         catalogo.StandardOutput.ReadLine()
-        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() catalogo.Kill()
         WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & porta)
         Dim pronto As New ManualResetEvent(False)
         ui = New Thread(Sub()
@@ -44,6 +46,14 @@ Public Module Programma
         ui.IsBackground = True
         ui.Start()
         pronto.WaitOne()
+    End Sub
+
+    ''' <summary>Stops the UI thread and the stand-in, so the test host can end.</summary>
+    Public Sub Chiudi()
+        If ui Is Nothing Then Return
+        catalogo.Kill()
+        invoker.BeginInvoke(New Action(AddressOf Application.ExitThread))
+        ui.Join(5000)
     End Sub
 
     Public Function PortaLibera() As Integer
@@ -128,7 +138,7 @@ Public Module Programma
     End Sub
 
     ''' <summary>A common dialog of Mono's (print, save) is answered by clicking its button.</summary>
-    Public Sub Premi(ByVal dialogo As CommonDialog, ByVal pulsante As String, Optional ByVal prima As Action = Nothing)
+    Public Sub PremiNelDialogo(ByVal dialogo As CommonDialog, ByVal pulsante As String, Optional ByVal prima As Action = Nothing)
         Dim campo = Function(nome As String, tipo As Type) tipo.GetField(nome, BindingFlags.NonPublic Or BindingFlags.Instance)
         Quando(Function()
                    Dim f = CType(campo("form", GetType(CommonDialog)).GetValue(dialogo), Form)
@@ -173,10 +183,34 @@ Public Module Programma
     End Sub
 End Module
 
+''' <summary>All tests share the program's UI thread, one at a time; at the end it stops.</summary>
+<CollectionDefinition("Programma")>
+Public Class ProgrammaCollezione
+    Implements ICollectionFixture(Of Chiusura)
+End Class
+
+Public Class Chiusura
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Chiudi()
+    End Sub
+End Class
+
 ''' <summary>Mouse and click events raised on the program's controls as a user's would be.</summary>
 Public Module Mouse
     Private Sub Evento(ByVal controllo As Control, ByVal metodo As String, ByVal argomento As EventArgs)
         GetType(Control).GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(controllo, {argomento})
+    End Sub
+
+    ''' <summary>A click on a button as a user makes it: first on the tab that holds it.</summary>
+    Public Sub Premi(ByVal pulsante As Button)
+        Dim c As Control = pulsante
+        Do Until c Is Nothing
+            If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
+            c = c.Parent
+        Loop
+        pulsante.PerformClick()
     End Sub
 
     Public Sub Clic(ByVal controllo As Control)
