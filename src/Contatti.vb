@@ -21,15 +21,13 @@ Public Class Contatti
                 ' leaves the window open.
                 Exit Sub
             End Try
-            ' The window closes before sending; if sending fails it is shown again as a dialog, so
-            ' the user can retry.
-            Me.Close()
+            ' The window closes once the message is sent; if sending fails it stays open, so the
+            ' user can retry.
             Try
                 cl.Send(messaggio)
-                cl.UseDefaultCredentials = True
+                Me.Close()
             Catch 'nel caso l'invio non sia riuscito
                 MsgBox("Ci sono prolemi con l'invio del messaggio di posta. Verificare la connessione o le impostazioni dell'account.", MsgBoxStyle.Exclamation, "Info")
-                Me.ShowDialog()
             End Try
         End If
     End Sub

@@ -42,6 +42,8 @@ Partial Public Class Form1
         End If
         Cursor = Cursors.WaitCursor
         Dim vuoto As String() = {"", "", "", ""}
+        ' Form8 prints the list listFi and stamps its products.
+        listFi = indice
         utente.creaReport(listFile.Text, vuoto, tot(indice))
         Form8.ShowDialog()
         Cursor = Windows.Forms.Cursors.Default

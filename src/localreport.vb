@@ -24,7 +24,8 @@ Public Class localreport
             campi(2) = ""
             campi(3) = ""
             ' The total is found by the list's position in listFile, so tot must stay in the same
-            ' order as those items.
+            ' order as those items. Stampa stamps the products of the list listFi.
+            listFi = Form1.listFile.SelectedIndex
             utente.creaReport(Form1.listFile.Text, campi, tot(Form1.listFile.Items.IndexOf(Form1.listFile.Text)))
         Else
 
@@ -79,6 +80,7 @@ Public Class localreport
         campi(2) = ""
         campi(3) = ""
 
+        listFi = i
         utente.creaReport(elenco.Text, campi, tot(i))
 
         ReportViewer1.RefreshReport()

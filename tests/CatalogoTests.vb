@@ -67,4 +67,27 @@ Public Class CatalogoTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ContattiWebPassanoAlBrowserEPoiAlCatalogo()
+        Esegui(Sub()
+                   Avvia()
+                   With Forms.Form1
+                       .listWeb.SelectedIndex = 0
+                       Assert.True(.Web.Visible)
+                       Assert.True(.ToolStrip1.Visible)
+                       Assert.False(.data.Visible)
+                       .txtIndirizzo.Text = "www.celiachia.it"
+                       .go.PerformClick()
+                       Assert.Equal("http://www.celiachia.it", .txtIndirizzo.Text)
+                       .ToolStripButton1.PerformClick()
+                       .ToolStripButton2.PerformClick()
+                       .rdBtmProdotti.SelectedIndex = -1
+                       .rdBtmProdotti.SelectedIndex = 0
+                       Assert.True(.data.Visible)
+                       Assert.False(.Web.Visible)
+                       Assert.False(.ToolStrip1.Visible)
+                   End With
+               End Sub)
+    End Sub
+
 End Class

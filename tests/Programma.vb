@@ -224,3 +224,59 @@ Public Module Mouse
         Evento(griglia, If(doppio, "OnMouseDoubleClick", "OnMouseClick"), New MouseEventArgs(MouseButtons.Left, If(doppio, 2, 1), r.X + r.Width \ 2, r.Y + r.Height \ 2, 0))
     End Sub
 End Module
+
+Public Module Documenti
+    ''' <summary>The text of a PDF file, as pdftotext (poppler-utils) reads it.</summary>
+    Public Function TestoPdf(ByVal file As String) As String
+        Dim p = Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", "-layout """ & file & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        TestoPdf = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+    End Function
+End Module
+
+''' <summary>A loopback SMTP peer that keeps every message it receives.</summary>
+Public Class PeerSmtp
+    Private ReadOnly server As New TcpListener(IPAddress.Loopback, 0)
+    Public ReadOnly Ricevuti As New List(Of String)
+    Public ReadOnly Porta As Integer
+
+    Public Sub New()
+        server.Start()
+        Porta = CType(server.LocalEndpoint, IPEndPoint).Port
+        Dim t As New Thread(AddressOf Servi) With {.IsBackground = True}
+        t.Start()
+    End Sub
+
+    Private Sub Servi()
+        Do
+            Using c = server.AcceptTcpClient(), s = c.GetStream()
+                Dim r As New StreamReader(s)
+                Dim w As New StreamWriter(s) With {.AutoFlush = True, .NewLine = vbCrLf}
+                w.WriteLine("220 localhost")
+                Do
+                    Dim riga = r.ReadLine()
+                    If riga Is Nothing Then Exit Do
+                    Select Case riga.Split(" "c)(0).ToUpperInvariant()
+                        Case "DATA"
+                            w.WriteLine("354 avanti")
+                            Dim testo As New Text.StringBuilder
+                            Do
+                                riga = r.ReadLine()
+                                If riga = "." Then Exit Do
+                                testo.AppendLine(riga)
+                            Loop
+                            SyncLock Ricevuti
+                                Ricevuti.Add(testo.ToString())
+                            End SyncLock
+                            w.WriteLine("250 ok")
+                        Case "QUIT"
+                            w.WriteLine("221 ciao")
+                            Exit Do
+                        Case Else
+                            w.WriteLine("250 ok")
+                    End Select
+                Loop
+            End Using
+        Loop
+    End Sub
+End Class

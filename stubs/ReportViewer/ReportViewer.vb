@@ -87,6 +87,12 @@ End Class
 
 Public Class LocalReport
     Public Property ReportEmbeddedResource As String
+
+    Shared Sub New()
+        ' Fonts for the PDF come with PDFsharp; it finds none of its own on Linux.
+        PdfSharp.Fonts.GlobalFontSettings.FontResolver = New PdfSharp.Snippets.Font.FailsafeFontResolver()
+    End Sub
+
     Public ReadOnly Property DataSources As New Collection(Of ReportDataSource)
     Private ReadOnly valori As New Dictionary(Of String, String)
 
@@ -254,7 +260,7 @@ Public Class LocalReport
             pagina.Height = XUnit.FromPoint(p.Altezza)
             Using g = XGraphics.FromPdfPage(pagina)
                 For Each c In p.Celle
-                    Dim f As New XFont("DejaVu Sans", c.Corpo, If(c.Grassetto, XFontStyleEx.Bold, XFontStyleEx.Regular))
+                    Dim f As New XFont("Segoe WP", c.Corpo, If(c.Grassetto, XFontStyleEx.Bold, XFontStyleEx.Regular))
                     g.DrawString(c.Testo, f, XBrushes.Black, New XPoint(c.X, c.Y + c.Corpo))
                 Next
             End Using
