@@ -42,8 +42,10 @@ Public Class ReportTests
                    DueProdotti()
                    Dim cartella = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
                    Dim prima = If(Directory.Exists(cartella), Directory.GetFiles(cartella).Length, 0)
+                   Dim stampante = New Drawing.Printing.PrinterSettings().IsValid
                    Quando(Forms.Form8, Sub() Forms.Form8.btmStampa.PerformClick())
                    PremiNelDialogo(Forms.Form1.Print, "accept_button")
+                   If Not stampante Then Rispondi()
                    Forms.Form1.StampaToolStripButton.PerformClick()
                    Dim oggi = Date.UtcNow.ToLongDateString()
                    With celiachia.GetTables("Prodotti")
@@ -51,7 +53,7 @@ Public Class ReportTests
                        Assert.Equal(oggi, .Rows(4)(8))
                        Assert.Equal("", .Rows(1)(8).ToString())
                    End With
-                   If New Drawing.Printing.PrinterSettings().IsValid Then
+                   If stampante Then
                        Attendi(Function() Directory.Exists(cartella) AndAlso Directory.GetFiles(cartella).Length > prima)
                    Else
                        Using pagina As New Drawing.Imaging.Metafile(Path.Combine(Path.GetTempPath(), "Rossi.emf"))
