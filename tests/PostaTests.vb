@@ -19,6 +19,8 @@ Public Class PostaTests
                                                .txtDest.Text = "farmacia@example.org"
                                                .txtOggetto.Text = "Ordine di dicembre"
                                                .txtBody.Text = "Buongiorno"
+                                               .chcRicetta.Checked = True
+                                               .mese.SelectedIndex = 2
                                                .btmInvia.PerformClick()
                                            End With
                                        End Sub)
@@ -32,6 +34,10 @@ Public Class PostaTests
                    Assert.Contains("Subject: Ordine di dicembre", posta)
                    Assert.Contains("Rossi.pdf", posta)
                    Assert.Contains("application/pdf", posta)
+                   Dim allegato = TestoPdf(Path.Combine(Path.GetTempPath(), "Rossi.pdf"))
+                   Assert.Contains("Spaghetti", allegato)
+                   Assert.Contains("Ricetta del mese di:", allegato)
+                   Assert.Contains("marzo", allegato)
                    Assert.Equal(Date.UtcNow.ToLongDateString(), celiachia.GetTables("Prodotti").Rows(0)(8))
                End Sub)
     End Sub

@@ -63,8 +63,9 @@ Public Class ReportViewer
             e.Graphics.ScaleTransform(96.0F / 72, 96.0F / 72)
             e.Graphics.FillRectangle(Brushes.White, 0, 0, p.Larghezza, p.Altezza)
             For Each c In p.Celle
-                Using f As New Font(FontFamily.GenericSansSerif, c.Corpo, If(c.Grassetto, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.Point)
-                    e.Graphics.DrawString(c.Testo, f, Brushes.Black, New RectangleF(c.X, c.Y, c.Larghezza, c.Altezza))
+                Using f As New Font(FontFamily.GenericSansSerif, c.Corpo, If(c.Grassetto, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.Point),
+                      riga As New StringFormat(StringFormatFlags.NoWrap) With {.Trimming = StringTrimming.EllipsisCharacter}
+                    e.Graphics.DrawString(c.Testo, f, Brushes.Black, New RectangleF(c.X, c.Y, c.Larghezza, c.Altezza + c.Corpo), riga)
                 End Using
             Next
             e.Graphics.Restore(stato)
@@ -311,16 +312,18 @@ Friend Module Emf
             Using percorso As New GraphicsPath
                 percorso.AddString(c.Testo, FontFamily.GenericSansSerif, If(c.Grassetto, 1, 0), c.Corpo, New PointF(c.X, c.Y), StringFormat.GenericTypographic)
                 percorso.Flatten()
-                If percorso.PointCount = 0 Then Continue For
+                ' One polygon per figure of the outline; a figure of fewer than 3 points fills nothing.
                 Dim punti = percorso.PathPoints, tipi = percorso.PathTypes
-                Dim conteggi As New List(Of Integer)
+                Dim figure As New List(Of List(Of PointF))
                 For i = 0 To tipi.Length - 1
-                    If (tipi(i) And 7) = 0 Then conteggi.Add(0)
-                    conteggi(conteggi.Count - 1) += 1
+                    If (tipi(i) And 7) = 0 Then figure.Add(New List(Of PointF))
+                    figure(figure.Count - 1).Add(punti(i))
                 Next
-                Dim dati As New List(Of Integer) From {0, 0, CInt(p.Larghezza * Scala), CInt(p.Altezza * Scala), conteggi.Count, punti.Length}
-                dati.AddRange(conteggi)
-                For Each pt In punti
+                figure.RemoveAll(Function(f) f.Count < 3)
+                If figure.Count = 0 Then Continue For
+                Dim dati As New List(Of Integer) From {0, 0, CInt(p.Larghezza * Scala), CInt(p.Altezza * Scala), figure.Count, figure.Sum(Function(f) f.Count)}
+                dati.AddRange(figure.Select(Function(f) f.Count))
+                For Each pt In figure.SelectMany(Function(f) f)
                     dati.Add(CInt(pt.X * Scala))
                     dati.Add(CInt(pt.Y * Scala))
                 Next
