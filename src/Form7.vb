@@ -97,6 +97,7 @@ Public Class Form7
             ' Month runs 1-12 and items are zero-based: March gives 3, item 2, "marzo".
             mese.Text = CStr(mese.Items(My.Computer.Clock.LocalTime.Month - 1))
         End If
+        mese_SelectedItemChanged(sender, e)
     End Sub
 
     Private Sub listAllega_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listAllega.SelectedIndexChanged

@@ -12,6 +12,7 @@ Public Class PostaTests
                    OrdinazioniTests.Aggiungi(0, "Dicembre", 2)
                    OrdinazioniTests.Apri("Dicembre")
                    Messaggi.Clear()
+                   Dim meseCorrente As String = Nothing
                    Quando(Forms.Form7, Sub()
                                            cl.Host = "127.0.0.1"
                                            cl.Port = peer.Porta
@@ -19,8 +20,8 @@ Public Class PostaTests
                                                .txtDest.Text = "farmacia@example.org"
                                                .txtOggetto.Text = "Ordine di dicembre"
                                                .txtBody.Text = "Buongiorno"
+                                               meseCorrente = CStr(.mese.Items(Date.Now.Month - 1))
                                                .chcRicetta.Checked = True
-                                               .mese.SelectedIndex = 2
                                                .btmInvia.PerformClick()
                                            End With
                                        End Sub)
@@ -37,7 +38,7 @@ Public Class PostaTests
                    Dim allegato = TestoPdf(Path.Combine(Path.GetTempPath(), "Rossi.pdf"))
                    Assert.Contains("Spaghetti", allegato)
                    Assert.Contains("Ricetta del mese di:", allegato)
-                   Assert.Contains("marzo", allegato)
+                   Assert.Contains(meseCorrente, allegato)
                    Assert.Equal(Date.UtcNow.ToLongDateString(), celiachia.GetTables("Prodotti").Rows(0)(8))
                End Sub)
     End Sub
