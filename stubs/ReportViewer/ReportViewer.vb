@@ -63,7 +63,7 @@ Public Class ReportViewer
             e.Graphics.ScaleTransform(96.0F / 72, 96.0F / 72)
             e.Graphics.FillRectangle(Brushes.White, 0, 0, p.Larghezza, p.Altezza)
             For Each c In p.Celle
-                Using f As New Font(FontFamily.GenericSansSerif, c.Corpo, If(c.Grassetto, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.Point),
+                Using f As New Font(FontFamily.GenericSansSerif, c.Corpo, If(c.Grassetto, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.World),
                       riga As New StringFormat(StringFormatFlags.NoWrap) With {.Trimming = StringTrimming.EllipsisCharacter}
                     e.Graphics.DrawString(c.Testo, f, Brushes.Black, New RectangleF(c.X, c.Y, c.Larghezza, c.Altezza + c.Corpo), riga)
                 End Using
