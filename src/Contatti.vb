@@ -17,8 +17,9 @@ Public Class Contatti
                 messaggio = New MailMessage(setting.indirizzo, "contatti@mail.example", txtOggetto.Text, txtMess.Text)
                 messaggio.DeliveryNotificationOptions = DeliveryNotificationOptions.OnSuccess 'funzione non disponibile per tutti gli smtp
             Catch
-                ' A sender address or text that MailMessage rejects ends the click silently and
-                ' leaves the window open.
+                ' A sender address or text that MailMessage rejects ends the click and leaves the
+                ' window open.
+                MsgBox("L'indirizzo di posta elettronica non è stato inserito correttamente nelle impostazioni.", MsgBoxStyle.Exclamation, "Info")
                 Exit Sub
             End Try
             ' The window closes once the message is sent; if sending fails it stays open, so the

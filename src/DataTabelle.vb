@@ -159,9 +159,9 @@ Public Class DataTabelle
             flag = 0
         End If
 
-        ' With flat True the lookup key is prodotto(1), otherwise prodotto(0). Either way
-        ' trovaProdotto compares it against column 0 by substring.
-        indice = trovaProdotto(nomeTabella, prodotto(flag))
+        ' With flat True the lookup key is the name, prodotto(1), in column 1; otherwise the code,
+        ' prodotto(0), in column 0.
+        indice = trovaProdotto(nomeTabella, prodotto(flag), flag)
 
         Dim tabella As DataTable = data.Tables(nomeTabella)
 
@@ -281,13 +281,12 @@ Public Class DataTabelle
 
     End Sub
 
-    Public Function trovaProdotto(ByVal nomeTabella As String, ByVal codice As String) As Integer
+    Public Function trovaProdotto(ByVal nomeTabella As String, ByVal codice As String, Optional ByVal colonna As Integer = 0) As Integer
         Dim i As Integer
         Dim tabella As DataTable = data.Tables(nomeTabella)
         For i = 0 To tabella.Rows.Count - 1
-            ' This is a substring match and the first hit wins, so "12" also finds "112". An empty
-            ' codice matches the first row.
-            If tabella.Rows(i).Item(0).ToString.Contains(codice) Then
+            ' The whole value must match, so "12" does not find "112".
+            If tabella.Rows(i).Item(colonna).ToString = codice Then
                 Return i
             End If
         Next i
@@ -376,9 +375,11 @@ Public Class DataTabelle
 
         Dim indice As Integer = trovaProdotto(nomeTabella, codice)
         Dim index As Integer = data.Tables.IndexOf(nomeTabella)
-        Dim prodotto As DataRow = data.Tables(nomeTabella).Rows(indice)
+        Dim prodotto As DataRow = Nothing
 
         Try
+            ' A code not in the order gives -1, and the row access throws into the message below.
+            prodotto = data.Tables(nomeTabella).Rows(indice)
             Form1.txtDescrizione.Text = "Done. Annullato l'aggiunta del prodotto " & prodotto.Item(1) & " all'ordinazione " & nomeTabella & "."
             For indice = 0 To 100
                 Form1.ProgressBar1.Value = indice
@@ -517,7 +518,8 @@ Public Class DataTabelle
       ByVal fileNameExtension As String, ByVal encoding As Encoding, _
       ByVal mimeType As String, ByVal willSeek As Boolean) As Stream
 
-        Dim boh As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), setting.cognome)
+        ' One file per page, numbered from 0, as every stream stays open until dispose.
+        Dim boh As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), setting.cognome & m_streams.Count)
         Dim stream As Stream = New FileStream(boh & fileNameExtension, _
            FileMode.Create)
         m_streams.Add(stream)
@@ -540,6 +542,8 @@ Public Class DataTabelle
            & "  <MarginBottom>0.25in</MarginBottom>" _
            & "</DeviceInfo>"
 
+        ' Streams of an earlier export that was never disposed are closed first.
+        If m_streams IsNot Nothing Then dispose()
         m_streams = New List(Of Stream)()
         ' The EMF output goes through CreateStream, one stream per page.
         localreport.ReportViewer1.LocalReport.Render("image", deviceInfo, _
@@ -559,6 +563,7 @@ Public Class DataTabelle
         ' Pages are drawn in the order they were rendered, one metafile per PrintPage call.
         Dim pageImage As New Metafile(m_streams(m_currentPageIndex))
         ev.Graphics.DrawImage(pageImage, ev.PageBounds)
+        pageImage.Dispose()
         m_currentPageIndex = CShort(m_currentPageIndex + 1)
         ' Printing stops once every rendered page has been drawn.
         ev.HasMorePages = (m_currentPageIndex < m_streams.Count)

@@ -108,6 +108,7 @@ Partial Public Class Form1
 
     Private Sub visualizzaMarca(ByVal str As String)
         Dim scelto As String = listMarca.Text
+        str = str.Replace("'", "''")
         sourceMarca.Filter = "Genere = '" & str & "'"
         sourceMarca.Sort = "Marca"
         listMarca.SelectedIndex = listMarca.FindStringExact(scelto)
@@ -121,7 +122,7 @@ Partial Public Class Form1
                 ' Both lists are back on "(..Tutti..)", so the order of choice starts over.
                 flat = 0
             Else
-                sourceData.Filter = "Marca = '" & listMarca.Text & "'"
+                sourceData.Filter = "Marca = '" & listMarca.Text.Replace("'", "''") & "'"
             End If
             Exit Sub
         End If
@@ -132,9 +133,9 @@ Partial Public Class Form1
             Case 0, 1
                 flat = 1
                 Call visualizzaMarca(listGenere.Text)
-                sourceData.Filter = "Genere = '" & listGenere.Text & "'"
+                sourceData.Filter = "Genere = '" & listGenere.Text.Replace("'", "''") & "'"
             Case Else
-                sourceData.Filter = "Genere = '" & listGenere.Text & "' and Marca = '" & listMarca.Text & "'"
+                sourceData.Filter = "Genere = '" & listGenere.Text.Replace("'", "''") & "' and Marca = '" & listMarca.Text.Replace("'", "''") & "'"
         End Select
         data.ClearSelection()
     End Sub
@@ -146,7 +147,7 @@ Partial Public Class Form1
                 sourceData.RemoveFilter()
                 flat = 0
             Else
-                sourceData.Filter = "Genere = '" & listGenere.Text & "'"
+                sourceData.Filter = "Genere = '" & listGenere.Text.Replace("'", "''") & "'"
             End If
             Exit Sub
         End If
@@ -155,9 +156,9 @@ Partial Public Class Form1
                 ' Brand chosen first, so the brand now limits the genre list.
                 flat = -1
                 Call visualizzaGenere(listMarca.Text)
-                sourceData.Filter = "Marca = '" & listMarca.Text & "'"
+                sourceData.Filter = "Marca = '" & listMarca.Text.Replace("'", "''") & "'"
             Case Else
-                sourceData.Filter = "Genere = '" & listGenere.Text & "' and Marca = '" & listMarca.Text & "'"
+                sourceData.Filter = "Genere = '" & listGenere.Text.Replace("'", "''") & "' and Marca = '" & listMarca.Text.Replace("'", "''") & "'"
         End Select
         data.ClearSelection()
     End Sub
@@ -489,13 +490,13 @@ Partial Public Class Form1
 
         If SaveFile.FileName = "" Then Exit Sub
         Try
-            ' Any export failure is treated as the file being open, and the save dialog is shown
-            ' again so another name can be chosen.
+            ' Any export failure is treated as the file being open, and the save dialog stays open
+            ' so another name can be chosen.
             If reportUtenteProdotti = True Then utente.esportaReport(SaveFile.FileName)
 
         Catch ex As Exception
             MsgBox("Il file è aperto. Inpossiile sovrascrivere.", MsgBoxStyle.Exclamation, "Info")
-            SaveFile.ShowDialog()
+            e.Cancel = True
         End Try
     End Sub
 
@@ -718,7 +719,7 @@ Partial Public Class Form1
     Private Sub go_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles go.Click
         Web.Navigate(txtIndirizzo.Text)
 
-        If txtIndirizzo.Text.Contains("http://") = True Then Exit Sub
+        If txtIndirizzo.Text.Contains("://") = True Then Exit Sub
         txtIndirizzo.Text = "http://" & txtIndirizzo.Text
     End Sub
 
@@ -794,8 +795,8 @@ Partial Public Class Form1
 #End Region
 
     Private Sub NuovoToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NuovoToolStripButton.Click
-        ' Opened non-modally here, unlike the menu commands that use ShowDialog.
-        NuovaOrdinazione.Show()
+        ' Modal like the menu commands, which could not show the form while it is open.
+        NuovaOrdinazione.ShowDialog()
     End Sub
 
 End Class

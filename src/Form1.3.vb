@@ -237,7 +237,7 @@ Partial Public Class Form1
     Private Sub txtIndirizzo_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtIndirizzo.KeyDown
         If e.KeyCode = Keys.Enter Then
             Web.Navigate(txtIndirizzo.Text)
-            If txtIndirizzo.Text.Contains("http://") Then Exit Sub
+            If txtIndirizzo.Text.Contains("://") Then Exit Sub
             txtIndirizzo.Text = "http://" & txtIndirizzo.Text
         End If
     End Sub

@@ -110,6 +110,8 @@ Public Class Form2
 
         Catch
 
+            lblGenere.Text = ""
+
         End Try
 
         Try
@@ -170,8 +172,8 @@ Public Class Form2
         End Try
 
         ' Cell order 1, 2, 3, 4, 5, 6, with the weight replaced by "" when cell 3 cannot be read
-        ' as text.
-        Dim listainefficiente() As String = {ww.Item(1).Value, ww.Item(2).Value, strspeciale, ww.Item(4).Value, ww.Item(5).Value, ww.Item(6).Value}
+        ' as text, and an empty genre read as "".
+        Dim listainefficiente() As String = {ww.Item(1).Value, ww.Item(2).Value, strspeciale, ww.Item(4).Value, ww.Item(5).Value.ToString, ww.Item(6).Value}
         utente.aggiungiProdotto(cmbList.Text, listainefficiente, False, numQuantità.Value)
 
         last = Nothing
@@ -209,6 +211,8 @@ Public Class Form2
     End Sub
 
     Private Sub btmAnn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btmAnn.Click
+        ' Undo works on the order the product was added to, last, even if another was chosen since.
+        cmbList.Text = cmbList.Items(last).ToString
         Dim ww As DataGridViewCellCollection = Form1.data.Rows.Item(index).Cells
 
         Dim strspeciale As String
@@ -221,7 +225,7 @@ Public Class Form2
             strspeciale = ""
 
         End Try
-        Dim listainefficiente() As String = {ww.Item(1).Value, ww.Item(2).Value, strspeciale, ww.Item(4).Value, ww.Item(5).Value, ww.Item(6).Value}
+        Dim listainefficiente() As String = {ww.Item(1).Value, ww.Item(2).Value, strspeciale, ww.Item(4).Value, ww.Item(5).Value.ToString, ww.Item(6).Value}
 
         ' Undo adds the negative of the quantity last added.
         utente.aggiungiProdotto(cmbList.Text, listainefficiente, False, -qntiniziale)

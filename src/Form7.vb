@@ -29,10 +29,11 @@ Public Class Form7
     End Sub
 
     ''' <summary>
-    ''' chiudi, set by the Chiudi button, skips sending. It is set again after one attempt.
+    ''' chiudi, set by the Chiudi button, skips sending. It is set again after one attempt. Without a
+    ''' message built by Invia, as when the window's close box is used, nothing is sent.
     ''' </summary>
     Private Sub Form7_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        If chiudi Then Exit Sub
+        If chiudi Or mess Is Nothing Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         If Not listAllega.Text = "" Then
             Dim path As String = IO.Path.GetTempPath()
@@ -65,6 +66,7 @@ Public Class Form7
 
     Private Sub Form7_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         listAllega.Items.Clear()
+        mess = Nothing
         cl = New SmtpClient("smtp.posta.example")
 
         Dim basicAuthenticationInfo As New NetworkCredential("contatti@posta.example", "PASSWORD_PLACEHOLDER")
@@ -133,12 +135,13 @@ Public Class Form7
     End Sub
 
     ''' <summary>
-    ''' The combo box is editable, so this also fires for typed text, not only for list picks.
+    ''' The combo box is editable, so this also fires for typed text, not only for list picks; text
+    ''' that names no list builds no report.
     ''' </summary>
     Private Sub listAllega_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listAllega.TextChanged
         If listAllega.Text = "" Then
             chcRicetta.Checked = False
-        Else
+        ElseIf utente.GetDataSet().Tables.Contains(listAllega.Text) Then
             Me.Cursor = Cursors.WaitCursor
             index = utente.GetDataSet().Tables.IndexOf(listAllega.Text)
 

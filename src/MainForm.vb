@@ -15,6 +15,8 @@ Public Class MainForm
                 read.Close()
                 Exit For
             Catch ex As Exception
+                ' A reader left open by a failed parse is closed before the next attempt.
+                If read IsNot Nothing Then read.Close()
                 SplashScreen1.Close()
                 salva(i) = ex.Message
             End Try

@@ -93,9 +93,11 @@ Module Module1
         Dim deserializer As New XmlSerializer(GetType(Settaggi))
         leggitore = New StreamReader(salva + "\setting.xml")
 
-        setting = DirectCast(deserializer.Deserialize(leggitore), Settaggi)
-
-        leggitore.Close()
+        Try
+            setting = DirectCast(deserializer.Deserialize(leggitore), Settaggi)
+        Finally
+            leggitore.Close()
+        End Try
 
     End Sub
     ''' <summary>

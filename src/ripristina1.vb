@@ -51,10 +51,12 @@ Public Class ripristina1
             Try
                 lblPeso.Text = .Item(2).Value & " g"
             Catch
+                lblPeso.Text = ""
             End Try
             Try
                 lblGenere.Text = .Item(4).Value
             Catch
+                lblGenere.Text = ""
             End Try
 
             pos = celiachia.trovaProdottoCeliachia("Prodotti", .Item(0).Value)
@@ -88,8 +90,8 @@ Public Class ripristina1
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' A single space in cell 0 picks the quantity update keyed by name, weight, brand and
         ' price; any other value goes through aggiungiProdotto with the whole row.
-        If (Form1.datacliente.Rows(indiceProdotto).Cells(0).Value = " ") Then
-            With Form1.datacliente.Rows(indiceProdotto).Cells
+        If (Form1.datacliente.Rows(index).Cells(0).Value = " ") Then
+            With Form1.datacliente.Rows(index).Cells
                 Dim prod() As String = {.Item(1).Value, .Item(2).Value, .Item(3).Value, .Item(5).Value}
                 utente.modificaQuantitàAggiunti(Form1.listFile.Text, prod, numQuantità.Value - qntiniziale)
             End With
@@ -114,9 +116,9 @@ Public Class ripristina1
     End Sub
 
     Private Sub btmAnn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btmAnn.Click
-        If (Form1.datacliente.Rows(indiceProdotto).Cells(0).Value = " ") Then
+        If (Form1.datacliente.Rows(index).Cells(0).Value = " ") Then
             Dim prod(3) As String
-            With Form1.datacliente.Rows(indiceProdotto).Cells
+            With Form1.datacliente.Rows(index).Cells
                 prod(0) = .Item(1).Value
                 prod(1) = .Item(2).Value
                 prod(2) = .Item(3).Value
@@ -143,6 +145,8 @@ Public Class ripristina1
             Dim x As Integer = txtNuovoPrezzo.Text
         Catch ex As Exception
             If txtNuovoPrezzo.Text.IndexOf(",") < 0 Then MsgBox("Il saparatore tra le cifre intere e decimali deve essere la virgola.", MsgBoxStyle.Information, "Info")
+            ' A price that is not a number is not saved.
+            Exit Sub
         End Try
         utente.aggiornaPrezzo(Form1.listFile.Text, Form1.datacliente.Rows(index).Cells(1).Value, txtNuovoPrezzo.Text)
         Dim pos As Short = Form1.listFile.Items.IndexOf(Form1.listFile.Text)

@@ -55,6 +55,31 @@ Public Class CatalogoTests
     End Sub
 
     <Fact>
+    Public Sub GenereEMarcaConLApostrofoFiltranoIProdotti()
+        Esegui(Sub()
+                   Avvia()
+                   With celiachia.GetDataSet()
+                       .Tables("Prodotti").Rows.Add("13", "P1013", "Pici", "500", "L'Aia", "Pasta all'uovo", "4,10")
+                       .Tables("Genere_Marca").Rows.Add("Pasta all'uovo", "(..Tutti..)")
+                       .Tables("Genere_Marca").Rows.Add("(..Tutti..)", "L'Aia")
+                       .Tables("Genere_Marca").Rows.Add("Pasta all'uovo", "L'Aia")
+                   End With
+                   Scegli(Forms.Form1.listGenere, "Pasta all'uovo")
+                   Assert.Equal({"Pici"}, Prodotti())
+                   Scegli(Forms.Form1.listMarca, "L'Aia")
+                   Assert.Equal({"Pici"}, Prodotti())
+                   Scegli(Forms.Form1.listGenere, "(..Tutti..)")
+                   Assert.Equal({"Pici"}, Prodotti())
+                   Scegli(Forms.Form1.listMarca, "(..Tutti..)")
+                   Scegli(Forms.Form1.listMarca, "L'Aia")
+                   Scegli(Forms.Form1.listGenere, "Pasta all'uovo")
+                   Assert.Equal({"Pici"}, Prodotti())
+                   Scegli(Forms.Form1.listMarca, "(..Tutti..)")
+                   Assert.Equal({"Pici"}, Prodotti())
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CercaTrovaNomeGenereEInizioDellaMarca()
         Esegui(Sub()
                    Avvia()

@@ -57,6 +57,14 @@ Public Class OrdinazioniTests
                    Forms.Form1.NuovaOrdinazioneToolStripMenuItem.PerformClick()
                    Assert.Equal({"Il nome è già stato scelto per un'altra ordinazione."}, Messaggi)
                    Assert.Equal(2, Forms.Form1.listFile.Items.Count)
+                   Quando(Forms.NuovaOrdinazione, Sub()
+                                                       Forms.NuovaOrdinazione.txtOrdinazione.Text = "Febbraio"
+                                                       Forms.NuovaOrdinazione.btmOk.PerformClick()
+                                                   End Sub)
+                   Quando(Forms.NuovaOrdinazione, Sub() Forms.NuovaOrdinazione.btmAnnulla.PerformClick())
+                   Forms.Form1.NuovoToolStripButton.PerformClick()
+                   Forms.Form1.NuovaOrdinazioneToolStripMenuItem.PerformClick()
+                   Assert.Equal({"Dicembre", "Gennaio", "Febbraio"}, Forms.Form1.listFile.Items.Cast(Of String))
                End Sub)
     End Sub
 
@@ -74,6 +82,13 @@ Public Class OrdinazioniTests
                    Assert.Equal(0D, tot(0))
                    Assert.Equal("10,40", Forms.Form1.txtTotspesa.Text)
                    Assert.Equal("Nell'ordinazione Gennaio", Forms.Form1.lblinfospesa.Text)
+                   celiachia.GetTables("Prodotti").Rows.Add("13", "P100", "Pici", "500", "Pastarella", "Pasta", "4,10")
+                   Aggiungi(12, "Gennaio", 1)
+                   Assert.Equal({"Spaghetti 3 7,20", "Pane in cassetta 1 3,20", "Pici 1 4,10"}, Righe("Gennaio"))
+                   Messaggi.Clear()
+                   Rispondi()
+                   utente.annullaAggiunta("Dicembre", "P1001")
+                   Assert.Equal({"Il prodotto non è stato aggiunto alla lista."}, Messaggi)
                End Sub)
     End Sub
 
@@ -82,6 +97,8 @@ Public Class OrdinazioniTests
         Esegui(Sub()
                    Avvia()
                    NuovaLista("Dicembre")
+                   NuovaLista("Gennaio")
+                   celiachia.GetTables("Prodotti").Rows(1)("Genere") = DBNull.Value
                    Aggiungi(1, "Dicembre", 1)
                    Dim visti As New List(Of String)
                    Quando(Forms.Form2, Sub()
@@ -90,6 +107,7 @@ Public Class OrdinazioniTests
                                                .numQuantità.Value = 2
                                                Premi(.Button1)
                                                visti.Add(Righe("Dicembre")(0))
+                                               .cmbList.Text = "Gennaio"
                                                Premi(.btmAnn)
                                                visti.Add(Righe("Dicembre")(0))
                                                .btmSucc.PerformClick()
@@ -103,6 +121,7 @@ Public Class OrdinazioniTests
                    ClicCella(Forms.Form1.data, 1, doppio:=True)
                    Assert.Equal({"Penne rigate 3 6,90", "Penne rigate 1 2,30", "Fusilli", "Spaghetti"}, visti)
                    Assert.Equal(2.3D, tot(0))
+                   Assert.Empty(Righe("Gennaio"))
                End Sub)
     End Sub
 
@@ -125,12 +144,24 @@ Public Class OrdinazioniTests
                                                    End With
                                                End Sub)
                    Clic(Forms.Form1.btmNuovoProdotto)
-                   With utente.GetTables("Gennaio").Rows(0)
-                       Assert.Equal(" ", .Item(0))
-                       Assert.Equal("Pizza surgelata 2 9,00", .Item(1) & " " & .Item(6) & " " & .Item(7))
-                   End With
+                   Assert.Equal(" ", utente.GetTables("Gennaio").Rows(0).Item(0))
+                   Assert.Equal({"Pizza surgelata 2 9,00"}, Righe("Gennaio"))
                    Assert.Equal(9D, tot(1))
                    Assert.Equal("9,00", Forms.Form1.txtTotspesa.Text)
+                   Quando(Forms.nuovoProdotto, Sub()
+                                                   With Forms.nuovoProdotto
+                                                       .cmbList.Text = "Gennaio"
+                                                       .txtNome.Text = "Pizza surgelata"
+                                                       .txtPeso.Text = "350"
+                                                       .txtMarca.Text = "Forno Libero"
+                                                       .txtGenere.Text = "Pizze"
+                                                       .txtPrezzo.Text = "4,50"
+                                                       .btmOk.PerformClick()
+                                                   End With
+                                               End Sub)
+                   Clic(Forms.Form1.btmNuovoProdotto)
+                   Assert.Equal({"Pizza surgelata 3 13,50"}, Righe("Gennaio"))
+                   Assert.Equal(13.5D, tot(1))
                End Sub)
     End Sub
 
@@ -204,16 +235,21 @@ Public Class OrdinazioniTests
                    Aggiungi(4, "Dicembre", 2)
                    Apri("Dicembre")
                    ClicCella(Forms.Form1.datacliente, Riga("Spaghetti"))
+                   Messaggi.Clear()
                    Quando(Forms.ripristina1, Sub()
                                                  With Forms.ripristina1
                                                      .numQuantità.Value = 4
                                                      Premi(.Button1)
+                                                     .txtNuovoPrezzo.Text = "tre"
+                                                     Premi(.btmModificaPrezzo)
                                                      .txtNuovoPrezzo.Text = "3.00"
                                                      Premi(.btmModificaPrezzo)
                                                      .btmAnnulla.PerformClick()
                                                  End With
                                              End Sub)
+                   Rispondi()
                    Forms.Form1.OttieniInformazioniToolStripMenuItem2.PerformClick()
+                   Assert.Equal({"Il saparatore tra le cifre intere e decimali deve essere la virgola."}, Messaggi)
                    Assert.Equal(12D, CDec(utente.GetTables("Dicembre").Rows(0)("Totale")))
                    Assert.Equal(3D, CDec(utente.GetTables("Dicembre").Rows(0)("Prezzo")))
                    Assert.Equal(18.4D, tot(0))
@@ -247,10 +283,25 @@ Public Class OrdinazioniTests
                    Assert.Contains("Pizza 3 13,50", Righe("Dicembre"))
                    Assert.Equal(15.9D, tot(0))
                    ClicCella(Forms.Form1.datacliente, Riga("Pizza"))
+                   Dim salvata As String = Nothing
+                   Quando(Forms.ripristina1, Sub()
+                                                 With Forms.ripristina1
+                                                     .btmPre.PerformClick()
+                                                     .numQuantità.Value = 2
+                                                     Premi(.Button1)
+                                                     salvata = String.Join(", ", Righe("Dicembre"))
+                                                     Premi(.btmAnn)
+                                                 End With
+                                             End Sub)
+                   Forms.Form1.OttieniInformazioniToolStripMenuItem2.PerformClick()
+                   Assert.Equal("Spaghetti 2 4,80, Pizza 3 13,50", salvata)
+                   Assert.Equal({"Pizza 3 13,50"}, Righe("Dicembre"))
+                   Assert.Equal(13.5D, tot(0))
+                   ClicCella(Forms.Form1.datacliente, Riga("Pizza"))
                    Quando(Forms.ripristina1, Sub() Premi(Forms.ripristina1.btmAnn))
                    Forms.Form1.OttieniInformazioniToolStripMenuItem2.PerformClick()
-                   Assert.Equal({"Spaghetti 1 2,40"}, Righe("Dicembre"))
-                   Assert.Equal(2.4D, tot(0))
+                   Assert.Empty(Righe("Dicembre"))
+                   Assert.Equal(0D, tot(0))
                End Sub)
     End Sub
 

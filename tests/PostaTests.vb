@@ -40,6 +40,18 @@ Public Class PostaTests
                    Assert.Contains("Ricetta del mese di:", allegato)
                    Assert.Contains(meseCorrente, allegato)
                    Assert.Equal(Date.UtcNow.ToLongDateString(), celiachia.GetTables("Prodotti").Rows(0)(8))
+                   ' Opened again, a name typed in part, then closed with the window's close box: nothing is sent.
+                   Quando(Forms.Form7, Sub()
+                                           cl.Host = "127.0.0.1"
+                                           cl.Port = peer.Porta
+                                           Forms.Form7.listAllega.Text = "Dic"
+                                           Forms.Form7.listAllega.Text = "Dicembre"
+                                           Forms.Form7.Close()
+                                       End Sub)
+                   Forms.Form1.InviaToolStripMenuItem1.PerformClick()
+                   Threading.Thread.Sleep(200)
+                   Assert.Single(Messaggi)
+                   Assert.Single(peer.Ricevuti)
                End Sub)
     End Sub
 

@@ -39,6 +39,8 @@ Public Module Programma
                             Dim h = invoker.Handle
                             Dim timer As New System.Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
                             AddHandler timer.Tick, AddressOf Passo
+                            ' An error in an event handler, which ends the program, fails the test.
+                            AddHandler Application.ThreadException, Sub(s, ev) erroreDelPasso = ev.Exception
                             pronto.Set()
                             Application.Run()
                         End Sub)
@@ -88,11 +90,9 @@ Public Module Programma
     Private inCorso As Integer
     Private erroreDelPasso As Exception
 
-    ''' <summary>Runs the first step once it can; after 15 seconds the open dialogs are closed, so a test fails instead of hanging.</summary>
+    ''' <summary>Runs the first step once it can; a dialog left open for 15 seconds, with no step that can run, is closed, so a test fails instead of hanging.</summary>
     Private Sub Passo(ByVal sender As Object, ByVal e As EventArgs)
-        If passi.Count = 0 Then
-            attesa = Date.MaxValue
-        ElseIf passi.Peek().Key.Invoke() Then
+        If passi.Count > 0 AndAlso passi.Peek().Key.Invoke() Then
             attesa = Date.MaxValue
             ' Run after the tick, so that a dialog the step opens still gets its own steps.
             Dim azione = passi.Dequeue().Value
@@ -106,14 +106,29 @@ Public Module Programma
                                                    inCorso -= 1
                                                End Try
                                            End Sub))
+        ElseIf passi.Count = 0 And Not Application.OpenForms.Cast(Of Form).Any(Function(x) x.Modal) Then
+            attesa = Date.MaxValue
+        ElseIf erroreDelPasso IsNot Nothing And inCorso = 0 Then
+            ' A step that failed leaves its dialog open.
+            Interrompi()
         ElseIf attesa = Date.MaxValue Then
             attesa = Date.Now.AddSeconds(15)
         ElseIf Date.Now > attesa Then
-            For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-                f.DialogResult = DialogResult.Abort
-            Next
+            Interrompi()
         End If
     End Sub
+
+    ''' <summary>Closes the open dialogs; the text of a message box among them goes into Messaggi.</summary>
+    Private Sub Interrompi()
+        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+            If f.GetType().Name = "MessageBoxForm" Then Messaggi.Add(Testo(f))
+            f.DialogResult = DialogResult.Abort
+        Next
+    End Sub
+
+    Private Function Testo(ByVal box As Form) As String
+        Return CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+    End Function
 
     ''' <summary>Once condizione holds (a dialog is open), azione runs.</summary>
     Public Sub Quando(ByVal condizione As Func(Of Boolean), ByVal azione As Action)
@@ -132,7 +147,7 @@ Public Module Programma
                    Return box IsNot Nothing
                End Function,
                Sub()
-                   Messaggi.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
+                   Messaggi.Add(Testo(box))
                    box.DialogResult = risposta
                End Sub)
     End Sub

@@ -40,6 +40,11 @@ Public Class ReportTests
     Public Sub StampaDellaListaTimbraLaDataDeiSuoiProdotti()
         Esegui(Sub()
                    DueProdotti()
+                   ' Fifty more rows fill a second page.
+                   For i = 1 To 50
+                       utente.aggiungiProdotto("Gennaio", {"X" & i, "Prodotto " & i, "100", "Varie", "Varie", "1,00"}, False, 1)
+                   Next
+                   Messaggi.Clear()
                    Dim cartella = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
                    Dim prima = If(Directory.Exists(cartella), Directory.GetFiles(cartella).Length, 0)
                    Dim stampante = New Drawing.Printing.PrinterSettings().IsValid
@@ -56,7 +61,8 @@ Public Class ReportTests
                    If stampante Then
                        Attendi(Function() Directory.Exists(cartella) AndAlso Directory.GetFiles(cartella).Length > prima)
                    Else
-                       Using pagina As New Drawing.Imaging.Metafile(Path.Combine(Path.GetTempPath(), "Rossi.emf"))
+                       Assert.Equal({"Can't find printer ""PDFCreator""."}, Messaggi)
+                       Using pagina As New Drawing.Imaging.Metafile(Path.Combine(Path.GetTempPath(), "Rossi1.emf"))
                            Assert.True(pagina.Width > 0)
                        End Using
                    End If
