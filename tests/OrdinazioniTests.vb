@@ -131,35 +131,27 @@ Public Class OrdinazioniTests
                    Avvia()
                    NuovaLista("Dicembre")
                    NuovaLista("Gennaio")
-                   Quando(Forms.nuovoProdotto, Sub()
-                                                   With Forms.nuovoProdotto
-                                                       .cmbList.Text = "Gennaio"
-                                                       .txtNome.Text = "Pizza surgelata"
-                                                       .txtPeso.Text = "350"
-                                                       .txtMarca.Text = "Forno Libero"
-                                                       .txtGenere.Text = "Pizze"
-                                                       .txtPrezzo.Text = "4,50"
-                                                       .numero.Value = 2
-                                                       .btmOk.PerformClick()
-                                                   End With
-                                               End Sub)
-                   Clic(Forms.Form1.btmNuovoProdotto)
+                   Dim pizza = Sub(quanti As Integer)
+                                   Quando(Forms.nuovoProdotto, Sub()
+                                                                   With Forms.nuovoProdotto
+                                                                       .cmbList.Text = "Gennaio"
+                                                                       .txtNome.Text = "Pizza surgelata"
+                                                                       .txtPeso.Text = "350"
+                                                                       .txtMarca.Text = "Forno Libero"
+                                                                       .txtGenere.Text = "Pizze"
+                                                                       .txtPrezzo.Text = "4,50"
+                                                                       .numero.Value = quanti
+                                                                       .btmOk.PerformClick()
+                                                                   End With
+                                                               End Sub)
+                                   Clic(Forms.Form1.btmNuovoProdotto)
+                               End Sub
+                   pizza(2)
                    Assert.Equal(" ", utente.GetTables("Gennaio").Rows(0).Item(0))
                    Assert.Equal({"Pizza surgelata 2 9,00"}, Righe("Gennaio"))
                    Assert.Equal(9D, tot(1))
                    Assert.Equal("9,00", Forms.Form1.txtTotspesa.Text)
-                   Quando(Forms.nuovoProdotto, Sub()
-                                                   With Forms.nuovoProdotto
-                                                       .cmbList.Text = "Gennaio"
-                                                       .txtNome.Text = "Pizza surgelata"
-                                                       .txtPeso.Text = "350"
-                                                       .txtMarca.Text = "Forno Libero"
-                                                       .txtGenere.Text = "Pizze"
-                                                       .txtPrezzo.Text = "4,50"
-                                                       .btmOk.PerformClick()
-                                                   End With
-                                               End Sub)
-                   Clic(Forms.Form1.btmNuovoProdotto)
+                   pizza(1)
                    Assert.Equal({"Pizza surgelata 3 13,50"}, Righe("Gennaio"))
                    Assert.Equal(13.5D, tot(1))
                End Sub)
