@@ -79,8 +79,8 @@ Partial Class Form1
         Me.Web = New System.Windows.Forms.WebBrowser()
         Me.data = New System.Windows.Forms.DataGridView()
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip()
-        Me.ToolStripButton1 = New System.Windows.Forms.ToolStripButton()
-        Me.ToolStripButton2 = New System.Windows.Forms.ToolStripButton()
+        Me.IndietroToolStripButton = New System.Windows.Forms.ToolStripButton()
+        Me.HomeToolStripButton = New System.Windows.Forms.ToolStripButton()
         Me.txtIndirizzo = New System.Windows.Forms.ToolStripTextBox()
         Me.go = New System.Windows.Forms.ToolStripButton()
         Me.btmNuovoProdotto = New System.Windows.Forms.Button()
@@ -89,14 +89,14 @@ Partial Class Form1
         Me.lblTot = New System.Windows.Forms.Label()
         Me.ToolStrip2 = New System.Windows.Forms.ToolStrip()
         Me.NuovoToolStripButton = New System.Windows.Forms.ToolStripButton()
-        Me.ApriToolStripButton = New System.Windows.Forms.ToolStripButton()
+        Me.EliminaToolStripButton = New System.Windows.Forms.ToolStripButton()
         Me.SalvaToolStripButton = New System.Windows.Forms.ToolStripButton()
-        Me.ToolStripButton3 = New System.Windows.Forms.ToolStripButton()
+        Me.AnteprimaDiStampaToolStripButton = New System.Windows.Forms.ToolStripButton()
         Me.StampaToolStripButton = New System.Windows.Forms.ToolStripButton()
-        Me.ToolStripButton4 = New System.Windows.Forms.ToolStripButton()
-        Me.ToolStripButton5 = New System.Windows.Forms.ToolStripButton()
+        Me.InviaToolStripButton = New System.Windows.Forms.ToolStripButton()
+        Me.EsportaToolStripButton = New System.Windows.Forms.ToolStripButton()
         Me.toolStripSeparator = New System.Windows.Forms.ToolStripSeparator()
-        Me.TagliaToolStripButton = New System.Windows.Forms.ToolStripButton()
+        Me.OttieniInformazioniToolStripButton = New System.Windows.Forms.ToolStripButton()
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.OttieniInformazioniToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ModificaQuantitàDaAcquistareToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -768,7 +768,7 @@ Partial Class Form1
         '
         'ToolStrip1
         '
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton1, Me.ToolStripButton2, Me.txtIndirizzo, Me.go})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.IndietroToolStripButton, Me.HomeToolStripButton, Me.txtIndirizzo, Me.go})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(980, 25)
@@ -776,23 +776,23 @@ Partial Class Form1
         Me.ToolStrip1.Text = "ToolStrip1"
         Me.ToolStrip1.Visible = False
         '
-        'ToolStripButton1
+        'IndietroToolStripButton
         '
-        Me.ToolStripButton1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolStripButton1.Image = CType(resources.GetObject("ToolStripButton1.Image"), System.Drawing.Image)
-        Me.ToolStripButton1.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton1.Text = "< Indietro"
+        Me.IndietroToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.IndietroToolStripButton.Image = CType(resources.GetObject("IndietroToolStripButton.Image"), System.Drawing.Image)
+        Me.IndietroToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.IndietroToolStripButton.Name = "IndietroToolStripButton"
+        Me.IndietroToolStripButton.Size = New System.Drawing.Size(23, 22)
+        Me.IndietroToolStripButton.Text = "< Indietro"
         '
-        'ToolStripButton2
+        'HomeToolStripButton
         '
-        Me.ToolStripButton2.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
-        Me.ToolStripButton2.Image = CType(resources.GetObject("ToolStripButton2.Image"), System.Drawing.Image)
-        Me.ToolStripButton2.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Size = New System.Drawing.Size(38, 22)
-        Me.ToolStripButton2.Text = "Home"
+        Me.HomeToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.HomeToolStripButton.Image = CType(resources.GetObject("HomeToolStripButton.Image"), System.Drawing.Image)
+        Me.HomeToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.HomeToolStripButton.Name = "HomeToolStripButton"
+        Me.HomeToolStripButton.Size = New System.Drawing.Size(38, 22)
+        Me.HomeToolStripButton.Text = "Home"
         '
         'txtIndirizzo
         '
@@ -853,7 +853,7 @@ Partial Class Form1
         '
         Me.ToolStrip2.Dock = System.Windows.Forms.DockStyle.None
         Me.ToolStrip2.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
-        Me.ToolStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NuovoToolStripButton, Me.ApriToolStripButton, Me.SalvaToolStripButton, Me.ToolStripButton3, Me.StampaToolStripButton, Me.ToolStripButton4, Me.ToolStripButton5, Me.toolStripSeparator, Me.TagliaToolStripButton})
+        Me.ToolStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NuovoToolStripButton, Me.EliminaToolStripButton, Me.SalvaToolStripButton, Me.AnteprimaDiStampaToolStripButton, Me.StampaToolStripButton, Me.InviaToolStripButton, Me.EsportaToolStripButton, Me.toolStripSeparator, Me.OttieniInformazioniToolStripButton})
         Me.ToolStrip2.Location = New System.Drawing.Point(3, 0)
         Me.ToolStrip2.Name = "ToolStrip2"
         Me.ToolStrip2.RenderMode = System.Windows.Forms.ToolStripRenderMode.Professional
@@ -870,15 +870,15 @@ Partial Class Form1
         Me.NuovoToolStripButton.Text = "&Nuovo"
         Me.NuovoToolStripButton.ToolTipText = "Nuova Ordinazione"
         '
-        'ApriToolStripButton
+        'EliminaToolStripButton
         '
-        Me.ApriToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ApriToolStripButton.Enabled = False
-        Me.ApriToolStripButton.Image = CType(resources.GetObject("ApriToolStripButton.Image"), System.Drawing.Image)
-        Me.ApriToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ApriToolStripButton.Name = "ApriToolStripButton"
-        Me.ApriToolStripButton.Size = New System.Drawing.Size(23, 22)
-        Me.ApriToolStripButton.ToolTipText = "Elimina l'Ordinazione Selezionata" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)
+        Me.EliminaToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.EliminaToolStripButton.Enabled = False
+        Me.EliminaToolStripButton.Image = CType(resources.GetObject("EliminaToolStripButton.Image"), System.Drawing.Image)
+        Me.EliminaToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.EliminaToolStripButton.Name = "EliminaToolStripButton"
+        Me.EliminaToolStripButton.Size = New System.Drawing.Size(23, 22)
+        Me.EliminaToolStripButton.ToolTipText = "Elimina l'Ordinazione Selezionata" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)
         '
         'SalvaToolStripButton
         '
@@ -889,14 +889,14 @@ Partial Class Form1
         Me.SalvaToolStripButton.Size = New System.Drawing.Size(23, 22)
         Me.SalvaToolStripButton.Text = "&Salva"
         '
-        'ToolStripButton3
+        'AnteprimaDiStampaToolStripButton
         '
-        Me.ToolStripButton3.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolStripButton3.Image = CType(resources.GetObject("ToolStripButton3.Image"), System.Drawing.Image)
-        Me.ToolStripButton3.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton3.ToolTipText = "Anteprima di stampa"
+        Me.AnteprimaDiStampaToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.AnteprimaDiStampaToolStripButton.Image = CType(resources.GetObject("AnteprimaDiStampaToolStripButton.Image"), System.Drawing.Image)
+        Me.AnteprimaDiStampaToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.AnteprimaDiStampaToolStripButton.Name = "AnteprimaDiStampaToolStripButton"
+        Me.AnteprimaDiStampaToolStripButton.Size = New System.Drawing.Size(23, 22)
+        Me.AnteprimaDiStampaToolStripButton.ToolTipText = "Anteprima di stampa"
         '
         'StampaToolStripButton
         '
@@ -909,42 +909,42 @@ Partial Class Form1
         Me.StampaToolStripButton.Text = "&Stampa"
         Me.StampaToolStripButton.ToolTipText = "Stampa l'Ordinazione selezionata" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)
         '
-        'ToolStripButton4
+        'InviaToolStripButton
         '
-        Me.ToolStripButton4.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolStripButton4.Image = CType(resources.GetObject("ToolStripButton4.Image"), System.Drawing.Image)
-        Me.ToolStripButton4.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton4.Text = "ToolStripButton4"
-        Me.ToolStripButton4.ToolTipText = "Invia tramite posta elettronica"
+        Me.InviaToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.InviaToolStripButton.Image = CType(resources.GetObject("InviaToolStripButton.Image"), System.Drawing.Image)
+        Me.InviaToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.InviaToolStripButton.Name = "InviaToolStripButton"
+        Me.InviaToolStripButton.Size = New System.Drawing.Size(23, 22)
+        Me.InviaToolStripButton.Text = "ToolStripButton4"
+        Me.InviaToolStripButton.ToolTipText = "Invia tramite posta elettronica"
         '
-        'ToolStripButton5
+        'EsportaToolStripButton
         '
-        Me.ToolStripButton5.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolStripButton5.Enabled = False
-        Me.ToolStripButton5.Image = CType(resources.GetObject("ToolStripButton5.Image"), System.Drawing.Image)
-        Me.ToolStripButton5.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton5.Text = "ToolStripButton5"
-        Me.ToolStripButton5.ToolTipText = "Esporta in .pdf l'Ordinazione selezionata"
+        Me.EsportaToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.EsportaToolStripButton.Enabled = False
+        Me.EsportaToolStripButton.Image = CType(resources.GetObject("EsportaToolStripButton.Image"), System.Drawing.Image)
+        Me.EsportaToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.EsportaToolStripButton.Name = "EsportaToolStripButton"
+        Me.EsportaToolStripButton.Size = New System.Drawing.Size(23, 22)
+        Me.EsportaToolStripButton.Text = "ToolStripButton5"
+        Me.EsportaToolStripButton.ToolTipText = "Esporta in .pdf l'Ordinazione selezionata"
         '
         'toolStripSeparator
         '
         Me.toolStripSeparator.Name = "toolStripSeparator"
         Me.toolStripSeparator.Size = New System.Drawing.Size(6, 25)
         '
-        'TagliaToolStripButton
+        'OttieniInformazioniToolStripButton
         '
-        Me.TagliaToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.TagliaToolStripButton.Enabled = False
-        Me.TagliaToolStripButton.Image = CType(resources.GetObject("TagliaToolStripButton.Image"), System.Drawing.Image)
-        Me.TagliaToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.TagliaToolStripButton.Name = "TagliaToolStripButton"
-        Me.TagliaToolStripButton.Size = New System.Drawing.Size(23, 22)
-        Me.TagliaToolStripButton.Text = "&Taglia"
-        Me.TagliaToolStripButton.ToolTipText = "Ottieni le informazioni sul prodotto" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)
+        Me.OttieniInformazioniToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.OttieniInformazioniToolStripButton.Enabled = False
+        Me.OttieniInformazioniToolStripButton.Image = CType(resources.GetObject("OttieniInformazioniToolStripButton.Image"), System.Drawing.Image)
+        Me.OttieniInformazioniToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.OttieniInformazioniToolStripButton.Name = "OttieniInformazioniToolStripButton"
+        Me.OttieniInformazioniToolStripButton.Size = New System.Drawing.Size(23, 22)
+        Me.OttieniInformazioniToolStripButton.Text = "&Taglia"
+        Me.OttieniInformazioniToolStripButton.ToolTipText = "Ottieni le informazioni sul prodotto" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)
         '
         'ContextMenuStrip1
         '

@@ -84,7 +84,7 @@ Partial Public Class Form1
         posta = setting.posta
 
         ' Mail features are enabled only when the posta setting is on.
-        ToolStripButton4.Enabled = posta
+        InviaToolStripButton.Enabled = posta
 
         InviaToolStripMenuItem.Enabled = posta
 
@@ -272,9 +272,9 @@ Partial Public Class Form1
         ' Sending needs both a selected list and mail turned on.
         InviaToolStripMenuItem1.Enabled = seleziona_lista And setting.posta
 
-        ToolStripButton5.Enabled = seleziona_lista
+        EsportaToolStripButton.Enabled = seleziona_lista
 
-        ApriToolStripButton.Enabled = seleziona_lista
+        EliminaToolStripButton.Enabled = seleziona_lista
 
         StampaToolStripButton.Enabled = seleziona_lista
 
@@ -423,7 +423,7 @@ Partial Public Class Form1
     ' Cerca di controllare se è stato selezionato un prodotto se si attiva il menuToolStrip
 
     Private Sub data_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles data.LostFocus
-        TagliaToolStripButton.Enabled = False
+        OttieniInformazioniToolStripButton.Enabled = False
     End Sub
 
     Private Sub data_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles data.MouseClick
@@ -439,7 +439,7 @@ Partial Public Class Form1
         If e.Button = MouseButtons.Right Then
             menuTabella.Show(data, New Point(e.X, e.Y))
         End If
-        TagliaToolStripButton.Enabled = True
+        OttieniInformazioniToolStripButton.Enabled = True
 
     End Sub
 
@@ -626,11 +626,11 @@ Partial Public Class Form1
 
 #Region "accesso ToolStrip Web"
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndietroToolStripButton.Click
         Web.GoBack()
     End Sub
 
-    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HomeToolStripButton.Click
         Web.Navigate("http:\\www.celiachia.it")
     End Sub
 

@@ -13,8 +13,8 @@ Partial Class Form1
     Friend WithEvents listWeb As System.Windows.Forms.ListBox
     Friend WithEvents Web As System.Windows.Forms.WebBrowser
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
-    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents IndietroToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents HomeToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents txtDescrizione As System.Windows.Forms.ToolStripStatusLabel
@@ -31,16 +31,16 @@ Partial Class Form1
     Friend WithEvents infodata As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStrip2 As System.Windows.Forms.ToolStrip
     Friend WithEvents NuovoToolStripButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ApriToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents EliminaToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents SalvaToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents StampaToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents TagliaToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents OttieniInformazioniToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents AnteprimaDiStampaToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents InviaToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents datacliente As System.Windows.Forms.DataGridView
-    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents EsportaToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents OttieniInformazioniToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EliminaDallaListaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

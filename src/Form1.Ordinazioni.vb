@@ -11,7 +11,7 @@ Partial Public Class Form1
     ''' Deletes the selected order. The list and the drop-down items of the Aggiungi, Stampa and
     ''' Esporta menus share one index per order, so the same index is removed from each.
     ''' </summary>
-    Private Sub ApriToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ApriToolStripButton.Click
+    Private Sub ApriToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EliminaToolStripButton.Click
         If listFile.SelectedIndex = -1 Then
             Exit Sub
         Else
@@ -49,18 +49,18 @@ Partial Public Class Form1
         Cursor = Windows.Forms.Cursors.Default
     End Sub
 
-    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
+    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InviaToolStripButton.Click
         Form7.listAllega.Text = ""
         Form7.ShowDialog()
     End Sub
 
-    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
+    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnteprimaDiStampaToolStripButton.Click
         Cursor = Cursors.WaitCursor
         localreport.ShowDialog()
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
+    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EsportaToolStripButton.Click
         Dim indice As Int32 = listFile.SelectedIndex
         If indice = -1 Then
             Exit Sub
@@ -76,7 +76,7 @@ Partial Public Class Form1
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub TagliaToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TagliaToolStripButton.Click
+    Private Sub TagliaToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OttieniInformazioniToolStripButton.Click
         ' indiceProdotto is -1 when no product row is chosen. A click outside the rows sets it,
         ' and so does switching views.
         If indiceProdotto = -1 Then
@@ -92,7 +92,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub datacliente_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles datacliente.LostFocus
-        TagliaToolStripButton.Enabled = False
+        OttieniInformazioniToolStripButton.Enabled = False
     End Sub
 
     Private Sub datacliente_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles datacliente.MouseClick
@@ -108,11 +108,11 @@ Partial Public Class Form1
         If e.Button = MouseButtons.Right Then
             ContextMenuStrip1.Show(datacliente, New Point(e.X, e.Y))
         End If
-        ' These stay enabled until focus leaves the grid, which disables only the cut button
+        ' These stay enabled until focus leaves the grid, which disables only the info button
         ' again.
         OttieniInformazioniToolStripMenuItem.Enabled = True
         GiudizioToolStripMenuItem.Enabled = True
-        TagliaToolStripButton.Enabled = True
+        OttieniInformazioniToolStripButton.Enabled = True
     End Sub
 
     Private Sub OttieniInformazioniToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OttieniInformazioniToolStripMenuItem2.Click

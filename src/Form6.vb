@@ -61,7 +61,7 @@ Public Class Form6
 
         Form1.InviaToolStripMenuItem.Enabled = setting.posta
         Form1.ContattiToolStripMenuItem.Enabled = setting.posta
-        Form1.ToolStripButton4.Enabled = setting.posta
+        Form1.InviaToolStripButton.Enabled = setting.posta
         Form1.InviaToolStripMenuItem1.Enabled = setting.posta
 
         'Chiude il form

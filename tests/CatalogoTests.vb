@@ -104,8 +104,8 @@ Public Class CatalogoTests
                        .txtIndirizzo.Text = "www.celiachia.it"
                        .go.PerformClick()
                        Assert.Equal("http://www.celiachia.it", .txtIndirizzo.Text)
-                       .ToolStripButton1.PerformClick()
-                       .ToolStripButton2.PerformClick()
+                       .IndietroToolStripButton.PerformClick()
+                       .HomeToolStripButton.PerformClick()
                        .rdBtmProdotti.SelectedIndex = -1
                        .rdBtmProdotti.SelectedIndex = 0
                        Assert.True(.data.Visible)

@@ -310,7 +310,7 @@ Public Class OrdinazioniTests
                    Apri("Dicembre")
                    Forms.Form1.EliminaToolStripMenuItem.PerformClick()
                    Apri("Febbraio")
-                   Forms.Form1.ApriToolStripButton.PerformClick()
+                   Forms.Form1.EliminaToolStripButton.PerformClick()
                    With Forms.Form1
                        Assert.Equal({"Gennaio"}, .listFile.Items.Cast(Of String))
                        For Each menu In {.AggiungiToolStripMenuItem, .StampaToolStripMenuItem, .EsportaToolStripMenuItem}

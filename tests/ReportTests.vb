@@ -77,7 +77,7 @@ Public Class ReportTests
                    Quando(Forms.Form9, Sub() Forms.Form9.btmEsporta.PerformClick())
                    PremiNelDialogo(Forms.Form1.SaveFile, "openSaveButton",
                                    Sub() CType(GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Forms.Form1.SaveFile), ComboBox).Text = pdf)
-                   Forms.Form1.ToolStripButton5.PerformClick()
+                   Forms.Form1.EsportaToolStripButton.PerformClick()
                    Dim testo = TestoPdf(pdf)
                    Assert.Contains("Fusilli", testo)
                    Assert.Contains("Pane in cassetta", testo)
