@@ -121,7 +121,7 @@ Public Class DataTabelle
 
     End Sub
 
-    Public Sub aggiungiGuidizi(ByVal Tabella As DataTable)
+    Public Sub aggiungiGiudizi(ByVal Tabella As DataTable)
 
         Dim j As Integer
         Dim i As Integer
@@ -519,8 +519,8 @@ Public Class DataTabelle
       ByVal mimeType As String, ByVal willSeek As Boolean) As Stream
 
         ' One file per page, numbered from 0, as every stream stays open until dispose.
-        Dim boh As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), setting.cognome & m_streams.Count)
-        Dim stream As Stream = New FileStream(boh & fileNameExtension, _
+        Dim nomeFile As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), setting.cognome & m_streams.Count)
+        Dim stream As Stream = New FileStream(nomeFile & fileNameExtension, _
            FileMode.Create)
         m_streams.Add(stream)
         Return stream

@@ -83,30 +83,30 @@ Public Class Form2
 
         Dim indice As Integer = 1
 
-        Dim w As DataGridViewCellCollection = Form1.data.Rows.Item(index).Cells
+        Dim celle As DataGridViewCellCollection = Form1.data.Rows.Item(index).Cells
 
         ' Setting the quantity back to 1 also raises ValueChanged, so the price is computed with 1
         ' (e.g. 2.5 * 1 gives "2.5     per (1)").
         numQuantità.Value = 1
-        lblPrezzoA.Text = w.Item(6).Value * numQuantità.Value & "     per (" & numQuantità.Value & ")"
+        lblPrezzoA.Text = celle.Item(6).Value * numQuantità.Value & "     per (" & numQuantità.Value & ")"
 
         Me.Text = CStr(Form1.data.Rows.Item(index).Cells.Item(2).Value)
 
-        lblNome.Text = CStr(w.Item(2).Value)
+        lblNome.Text = CStr(celle.Item(2).Value)
 
-        lblNomeA.Text = CStr(w.Item(2).Value)
-        lblMarcaA.Text = CStr(w.Item(4).Value)
+        lblNomeA.Text = CStr(celle.Item(2).Value)
+        lblMarcaA.Text = CStr(celle.Item(4).Value)
 
-        lblMarca.Text = CStr(w.Item(4).Value)
-        lblMarca1.Text = CStr(w.Item(4).Value)
+        lblMarca.Text = CStr(celle.Item(4).Value)
+        lblMarca1.Text = CStr(celle.Item(4).Value)
         Try
-            lblPeso.Text = w.Item(3).Value & " g"
+            lblPeso.Text = celle.Item(3).Value & " g"
         Catch
         End Try
 
         Try
 
-            lblGenere.Text = CStr(w.Item(5).Value)
+            lblGenere.Text = CStr(celle.Item(5).Value)
 
         Catch
 
@@ -116,7 +116,7 @@ Public Class Form2
 
         Try
 
-            lblUltimo.Text = CStr(w.Item(9).Value)
+            lblUltimo.Text = CStr(celle.Item(9).Value)
 
         Catch
 
@@ -126,7 +126,7 @@ Public Class Form2
 
         Try
 
-            lblGiudizio.Text = CStr(w.Item(7).Value)
+            lblGiudizio.Text = CStr(celle.Item(7).Value)
 
         Catch
 
@@ -134,7 +134,7 @@ Public Class Form2
 
         End Try
 
-        w = Nothing
+        celle = Nothing
 
         ' Undo is only enabled by an addition, so moving to another product cancels it.
         btmAnn.Enabled = False
@@ -159,22 +159,22 @@ Public Class Form2
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim ww As DataGridViewCellCollection = Form1.data.Rows.Item(index).Cells
-        Dim strspeciale As String
+        Dim celle As DataGridViewCellCollection = Form1.data.Rows.Item(index).Cells
+        Dim peso As String
         Try
-            strspeciale = ww.Item(3).Value
+            peso = celle.Item(3).Value
 
 
         Catch ex As Exception
 
-            strspeciale = ""
+            peso = ""
 
         End Try
 
         ' Cell order 1, 2, 3, 4, 5, 6, with the weight replaced by "" when cell 3 cannot be read
         ' as text, and an empty genre read as "".
-        Dim listainefficiente() As String = {ww.Item(1).Value, ww.Item(2).Value, strspeciale, ww.Item(4).Value, ww.Item(5).Value.ToString, ww.Item(6).Value}
-        utente.aggiungiProdotto(cmbList.Text, listainefficiente, False, numQuantità.Value)
+        Dim prodotto() As String = {celle.Item(1).Value, celle.Item(2).Value, peso, celle.Item(4).Value, celle.Item(5).Value.ToString, celle.Item(6).Value}
+        utente.aggiungiProdotto(cmbList.Text, prodotto, False, numQuantità.Value)
 
         last = Nothing
         ' IndexOf gives -1 when the typed order name is not in the list.
@@ -184,12 +184,12 @@ Public Class Form2
         Form1.Label8.Text = "il totale attualmente è:"
 
         btmAnn.Enabled = True
-        strspeciale = _
-        "Aggiungo " & ww.Item(2).Value & "alla lista " & cmbList.Text & "!"
+        peso = _
+        "Aggiungo " & celle.Item(2).Value & "alla lista " & cmbList.Text & "!"
 
         qntiniziale = numQuantità.Value
 
-        ww = Nothing
+        celle = Nothing
         ToolTip1.InitialDelay = 100
         ToolTip1.SetToolTip(Button1, "Aggiunto " & Me.Text & " alla lista " & cmbList.Text)
         visualizza.Enabled = True
@@ -213,37 +213,37 @@ Public Class Form2
     Private Sub btmAnn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btmAnn.Click
         ' Undo works on the order the product was added to, last, even if another was chosen since.
         cmbList.Text = cmbList.Items(last).ToString
-        Dim ww As DataGridViewCellCollection = Form1.data.Rows.Item(index).Cells
+        Dim celle As DataGridViewCellCollection = Form1.data.Rows.Item(index).Cells
 
-        Dim strspeciale As String
+        Dim peso As String
         Try
-            strspeciale = ww.Item(3).Value
+            peso = celle.Item(3).Value
 
 
         Catch ex As Exception
 
-            strspeciale = ""
+            peso = ""
 
         End Try
-        Dim listainefficiente() As String = {ww.Item(1).Value, ww.Item(2).Value, strspeciale, ww.Item(4).Value, ww.Item(5).Value.ToString, ww.Item(6).Value}
+        Dim prodotto() As String = {celle.Item(1).Value, celle.Item(2).Value, peso, celle.Item(4).Value, celle.Item(5).Value.ToString, celle.Item(6).Value}
 
         ' Undo adds the negative of the quantity last added.
-        utente.aggiungiProdotto(cmbList.Text, listainefficiente, False, -qntiniziale)
+        utente.aggiungiProdotto(cmbList.Text, prodotto, False, -qntiniziale)
 
-        Dim x As Long = utente.trovaProdotto(cmbList.Text, ww.Item(1).Value)
+        Dim x As Long = utente.trovaProdotto(cmbList.Text, celle.Item(1).Value)
 
         ' When the quantity in column 6 reaches 0, the product is removed from the order.
         If utente.GetTables(cmbList.Text).Rows.Item(x).Item(6) = 0 Then
 
-            utente.eliminaProdotto(cmbList.Text, ww.Item(1).Value)
+            utente.eliminaProdotto(cmbList.Text, celle.Item(1).Value)
 
         End If
 
         Form1.ProgressBar1.Value = 0
 
-        Form1.txtDescrizione.Text = "Done. Annullato l'aggiunta del prodotto " & ww.Item(2).Value & " all'ordinazione " & cmbList.Text & "."
+        Form1.txtDescrizione.Text = "Done. Annullato l'aggiunta del prodotto " & celle.Item(2).Value & " all'ordinazione " & cmbList.Text & "."
 
-        ww = Nothing
+        celle = Nothing
         btmAnn.Enabled = False
         Form1.txtTotspesa.Text = CStr(tot(last))
         Form1.lblinfospesa.Text = "Nell'ordinazione " & cmbList.Text

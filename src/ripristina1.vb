@@ -1,7 +1,7 @@
 Public Class ripristina1
     Dim qntiniziale As Integer
     Dim index As Integer
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ripristina1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim str As DataGridView = Form1.datacliente
         index = indiceProdotto
         ' -1 means no product is selected, so the form closes before any row is read.
