@@ -35,8 +35,8 @@ Public Class Contatti
 
     Private Sub Contatti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Created on Load, so the client exists before any send.
-        cl = New SmtpClient(("smtp.mail.example"))
-        cl.Credentials = New NetworkCredential(("contatti@mail.example"), ("<SMTP_PASSWORD>"))
+        cl = New SmtpClient("smtp.mail.example")
+        cl.Credentials = New NetworkCredential("contatti@mail.example", "<SMTP_PASSWORD>")
 
     End Sub
 End Class

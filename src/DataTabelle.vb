@@ -8,10 +8,7 @@ Imports System.Text
 
 Public Class DataTabelle
 
-    Private stream As Stream
-    Private printDoc As PrintDocument
     Dim m_currentPageIndex As Int16 = 0
-    Dim stampa As String
     Private data As DataSet
     Private m_streams As List(Of Stream)
     Dim mesi() As String = {"gennaio", "febbraio", "marzo", "aprile", "maggio", "giugno", "luglio", "agosto", "settembre", "ottobre", "novembre", "dicembre"}
@@ -31,7 +28,6 @@ Public Class DataTabelle
     End Sub
 
     Sub New(ByVal dataset As DataSet)
-        data = New DataSet()
         ' This keeps the caller's DataSet itself. Edits made here are seen through the caller's
         ' reference.
         data = dataset
@@ -47,7 +43,7 @@ Public Class DataTabelle
     Public Sub aggiungiTabella(ByVal nomeTabella As String)
 
         Dim i As Integer
-        Dim tabella As Object = New DataTable(nomeTabella)
+        Dim tabella As New DataTable(nomeTabella)
         With tabella
 
             .Columns.Add("Codice Prodotto", Type.GetType("System.String"))
@@ -64,7 +60,6 @@ Public Class DataTabelle
         Dim tmp() As Decimal
         ' tot holds one running total per order, indexed like data.Tables. This grows it by one
         ' and leaves the new slot at 0: with 3 totals, ReDim tot(3) gives 4 slots and tot(3) = 0.
-        ReDim tmp(tot.Length - 1)
         tmp = tot.Clone
         ReDim tot(tmp.Length)
         For i = 0 To tmp.Length - 1
@@ -81,7 +76,7 @@ Public Class DataTabelle
 
     Public Sub aggiungiTabellaGiudizi()
 
-        Dim tabella As Object = New DataTable("Giudizi")
+        Dim tabella As New DataTable("Giudizi")
         With tabella
             .Columns.Add("Codice_Prodotto", Type.GetType("System.String"))
             .Columns.Add("Giudizio", Type.GetType("System.String"))
@@ -206,7 +201,6 @@ Public Class DataTabelle
 
     Public Sub modificaQuantitàAggiunti(ByVal nomeTabella As String, ByVal info() As String, ByVal numero As Integer)
 
-        Dim flag As Integer = 1
         Dim i As Integer
         Dim indice As Integer
         Dim somma As Decimal
@@ -294,10 +288,9 @@ Public Class DataTabelle
         Return -1
     End Function
     Public Function trovaProdottoCeliachia(ByVal nomeTabella As String, ByVal codice As String)
-        Dim i As Integer, prova As String
+        Dim i As Integer
         Dim tabella As DataTable = data.Tables(nomeTabella)
         For i = 0 To tabella.Rows.Count - 1
-            prova = tabella.Rows(i).Item(1).ToString
             If tabella.Rows(i).Item(1).ToString.Contains(codice) Then
                 Return i
             End If
@@ -323,7 +316,7 @@ Public Class DataTabelle
         If indice = -1 Then
             Exit Sub
         End If
-        Dim i As Object = data.Tables.IndexOf(nomeTabella)
+        Dim i As Integer = data.Tables.IndexOf(nomeTabella)
 
         With data.Tables(nomeTabella).Rows(indice)
             ' Totale and the name are read before Delete, because a deleted row's current values
@@ -346,7 +339,7 @@ Public Class DataTabelle
     Public Sub eliminaProdotto(ByVal nomeTabella As String, ByVal info() As String)
 
         Dim i As Integer
-        Dim index As Object = data.Tables.IndexOf(nomeTabella)
+        Dim index As Integer = data.Tables.IndexOf(nomeTabella)
         Dim tabella As DataTable = data.Tables(nomeTabella)
         For i = 0 To tabella.Rows.Count - 1
             If tabella.Rows(i).Item(1) = info(0) And tabella.Rows(i).Item(2) = info(1) And tabella.Rows(i).Item(3) = info(2) And tabella.Rows(i).Item(5) = info(3) Then
@@ -564,7 +557,7 @@ Public Class DataTabelle
         Dim pageImage As New Metafile(m_streams(m_currentPageIndex))
         ev.Graphics.DrawImage(pageImage, ev.PageBounds)
         pageImage.Dispose()
-        m_currentPageIndex = CShort(m_currentPageIndex + 1)
+        m_currentPageIndex += 1
         ' Printing stops once every rendered page has been drawn.
         ev.HasMorePages = (m_currentPageIndex < m_streams.Count)
 

@@ -230,7 +230,7 @@ Partial Public Class Form1
         ' tot is indexed in parallel with the items of listFile.
         ToolTip1.SetToolTip(Me.listFile, "Il totale della lista " & listFile.Items(indicelist).ToString & " è " & tot(indicelist))
 
-        If indicelist <> -1 Then
+        If indicelist <> ListBox.NoMatches Then
             Me.Cursor = Cursors.Hand
         End If
 
@@ -570,11 +570,11 @@ Partial Public Class Form1
     Private Sub listWeb_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles listWeb.MouseMove
         Dim indicelist As Integer = listWeb.IndexFromPoint(New Point(e.X, e.Y))
 
-        If indicelist <> -1 Then
+        If indicelist <> ListBox.NoMatches Then
             Me.Cursor = Cursors.Hand
             ToolTip1.SetToolTip(Me.listWeb, internet(indicelist))
         End If
-        If indicelist = -1 Then
+        If indicelist = ListBox.NoMatches Then
             Me.Cursor = Cursors.Default
             ToolTip1.RemoveAll()
         End If

@@ -22,7 +22,7 @@ Public Class Form10
         End If
         qntiniziale = numero.Value
         ' Index of the current order, used to read its running total from tot.
-        last = CType(Form1.listFile.Items.IndexOf(Form1.listFile.Text), Short)
+        last = Form1.listFile.Items.IndexOf(Form1.listFile.Text)
         Form1.txtTotspesa.Text = tot(last)
         Form1.lblinfospesa.Text = "Nell'ordinazione " & Form1.listFile.Text
         Form1.Label8.Text = "il totale attualmente è:"
@@ -37,7 +37,7 @@ Public Class Form10
 
     Private Sub Form10_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         With Form1.datacliente
-            i = CType(indiceProdotto, Int16)
+            i = indiceProdotto
             ' Column 6 holds the quantity. It must be at least 1, the minimum of numero, or
             ' setting Value raises an exception.
             qntiniziale = CInt(.Rows(i).Cells(6).Value)

@@ -81,8 +81,6 @@ Public Class Form2
 
     Private Sub aggiorna(ByVal flat As Boolean)
 
-        Dim indice As Integer = 1
-
         Dim celle As DataGridViewCellCollection = Form1.data.Rows.Item(index).Cells
 
         ' Setting the quantity back to 1 also raises ValueChanged, so the price is computed with 1
@@ -176,7 +174,6 @@ Public Class Form2
         Dim prodotto() As String = {celle.Item(1).Value, celle.Item(2).Value, peso, celle.Item(4).Value, celle.Item(5).Value.ToString, celle.Item(6).Value}
         utente.aggiungiProdotto(cmbList.Text, prodotto, False, numQuantità.Value)
 
-        last = Nothing
         ' IndexOf gives -1 when the typed order name is not in the list.
         last = cmbList.Items.IndexOf(cmbList.Text)
         Form1.txtTotspesa.Text = CStr(tot(last))
@@ -184,9 +181,6 @@ Public Class Form2
         Form1.Label8.Text = "il totale attualmente è:"
 
         btmAnn.Enabled = True
-        peso = _
-        "Aggiungo " & celle.Item(2).Value & "alla lista " & cmbList.Text & "!"
-
         qntiniziale = numQuantità.Value
 
         celle = Nothing

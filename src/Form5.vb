@@ -7,7 +7,7 @@ Public Class Form5
     End Sub
 
     Private Sub btmOk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btmOk.Click
-        Dim i As Integer = CInt(indiceProdotto)
+        Dim i As Integer = indiceProdotto
         ' Only columns 1 to 6 are passed; column 0 is skipped. An empty weight or genre is passed as "".
         Dim prodotto() As String = {Form1.data.Rows(i).Cells(1).Value, Form1.data.Rows(i).Cells(2).Value, Form1.data.Rows(i).Cells(3).Value.ToString, Form1.data.Rows(i).Cells(4).Value, Form1.data.Rows(i).Cells(5).Value.ToString, Form1.data.Rows(i).Cells(6).Value}
         utente.aggiungiProdotto(Form1.AggiungiToolStripMenuItem.DropDownItems(listFi).Text, prodotto, False, CInt(numero.Value))

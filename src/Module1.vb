@@ -122,8 +122,7 @@ Module Module1
     Public Sub aggiornaTot(ByVal i As Integer)
         Dim j As Integer
 
-        Dim temp(tot.Length - 1) As Decimal
-        temp = tot.Clone
+        Dim temp() As Decimal = tot.Clone
         ' ReDim without Preserve clears tot, which is why the old values are cloned first.
         ReDim tot(tot.Length - 2)
         For j = 0 To i - 1 Step 1

@@ -17,7 +17,7 @@ Public Class NuovaOrdinazione
         utente.aggiungiTabella(str)
         aggiornaMenu(str)
         ' Read after aggiornaMenu. If the new name is not in listFile by then, IndexOf returns -1.
-        last = CType(Form1.listFile.Items.IndexOf(str), Short)
+        last = Form1.listFile.Items.IndexOf(str)
     End Sub
 
     Private Sub NuovaOrdinazione_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -2,14 +2,12 @@ Public Class ripristina1
     Dim qntiniziale As Integer
     Dim index As Integer
     Private Sub ripristina1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim str As DataGridView = Form1.datacliente
         index = indiceProdotto
         ' -1 means no product is selected, so the form closes before any row is read.
         If index = -1 Then
             Me.Close()
             Exit Sub
         End If
-        str = Nothing
         btmAnn.Text = "&Elimina"
         aggiorna()
         ' Remembers the order's position so the totals can still be refreshed after the form
