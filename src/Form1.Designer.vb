@@ -49,7 +49,7 @@ Partial Class Form1
         Me.InformazioniToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripContainer1 = New System.Windows.Forms.ToolStripContainer()
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer()
-        Me.rdBtmProdotti = New System.Windows.Forms.ListBox()
+        Me.listProdotti = New System.Windows.Forms.ListBox()
         Me.Label8 = New System.Windows.Forms.Label()
         Me.lblinfospesa = New System.Windows.Forms.Label()
         Me.txtTotspesa = New System.Windows.Forms.TextBox()
@@ -371,7 +371,7 @@ Partial Class Form1
         'SplitContainer1.Panel1
         '
         Me.SplitContainer1.Panel1.BackColor = System.Drawing.SystemColors.InactiveCaptionText
-        Me.SplitContainer1.Panel1.Controls.Add(Me.rdBtmProdotti)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.listProdotti)
         Me.SplitContainer1.Panel1.Controls.Add(Me.Label8)
         Me.SplitContainer1.Panel1.Controls.Add(Me.lblinfospesa)
         Me.SplitContainer1.Panel1.Controls.Add(Me.txtTotspesa)
@@ -387,21 +387,21 @@ Partial Class Form1
         Me.SplitContainer1.SplitterDistance = 192
         Me.SplitContainer1.TabIndex = 0
         '
-        'rdBtmProdotti
+        'listProdotti
         '
-        Me.rdBtmProdotti.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.listProdotti.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.rdBtmProdotti.BackColor = System.Drawing.SystemColors.InactiveCaptionText
-        Me.rdBtmProdotti.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.rdBtmProdotti.Font = New System.Drawing.Font("Comic Sans MS", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.rdBtmProdotti.FormattingEnabled = True
-        Me.rdBtmProdotti.ItemHeight = 21
-        Me.rdBtmProdotti.Items.AddRange(New Object() {"Elenco Prodotti"})
-        Me.rdBtmProdotti.Location = New System.Drawing.Point(18, 58)
-        Me.rdBtmProdotti.Name = "rdBtmProdotti"
-        Me.rdBtmProdotti.Size = New System.Drawing.Size(137, 21)
-        Me.rdBtmProdotti.TabIndex = 8
-        Me.ToolTip1.SetToolTip(Me.rdBtmProdotti, "Cliccando visualizza l'elenco dei prodotti" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "mutuabili che puoi aggiungere alle tue" & _
+        Me.listProdotti.BackColor = System.Drawing.SystemColors.InactiveCaptionText
+        Me.listProdotti.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.listProdotti.Font = New System.Drawing.Font("Comic Sans MS", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.listProdotti.FormattingEnabled = True
+        Me.listProdotti.ItemHeight = 21
+        Me.listProdotti.Items.AddRange(New Object() {"Elenco Prodotti"})
+        Me.listProdotti.Location = New System.Drawing.Point(18, 58)
+        Me.listProdotti.Name = "listProdotti"
+        Me.listProdotti.Size = New System.Drawing.Size(137, 21)
+        Me.listProdotti.TabIndex = 8
+        Me.ToolTip1.SetToolTip(Me.listProdotti, "Cliccando visualizza l'elenco dei prodotti" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "mutuabili che puoi aggiungere alle tue" & _
                 " " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "ordinazioni ")
         '
         'Label8

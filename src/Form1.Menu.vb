@@ -60,7 +60,7 @@ Partial Public Class Form1
         listMarca.DisplayMember = "Marca"
         Call visualizzaMarca("(..Tutti..)")
 
-        rdBtmProdotti.SelectedIndex = 0
+        listProdotti.SelectedIndex = 0
 
         mainform.adattaGriglia()
         lblBenvenuto.Text = "Ciao, " & setting.nome
@@ -293,7 +293,7 @@ Partial Public Class Form1
 
         ' Leaves product mode, so "Ottieni informazioni" opens ripristina1 instead of Form2.
         prodotti = False
-        rdBtmProdotti.ClearSelected()
+        listProdotti.ClearSelected()
         ' Trova la posizione della tabella all'interno del dataset
         sourceUtente.DataMember = utente.GetTables(i).TableName
         ' The grid makes the columns of the list's table when its data source is set again.
@@ -588,7 +588,7 @@ Partial Public Class Form1
         If listWeb.Text = "" Then Exit Sub
 
         prodotti = False
-        rdBtmProdotti.ClearSelected()
+        listProdotti.ClearSelected()
 
         listFile.ClearSelected()
         datacliente.Visible = False

@@ -190,13 +190,13 @@ Partial Public Class Form1
 
 #End Region
 
-    Private Sub rdBtmProdotti_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdBtmProdotti.MouseLeave
+    Private Sub rdBtmProdotti_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listProdotti.MouseLeave
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub rdBtmProdotti_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdBtmProdotti.SelectedIndexChanged
+    Private Sub rdBtmProdotti_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles listProdotti.SelectedIndexChanged
         ' Only the first entry changes the flag, and this handler only ever sets it to True.
-        If rdBtmProdotti.SelectedIndex = 0 Then
+        If listProdotti.SelectedIndex = 0 Then
             prodotti = True
         End If
         ' Exactly one of the two grids is visible at any time.
@@ -218,8 +218,8 @@ Partial Public Class Form1
         txtIndirizzo.Text = Web.Url.AbsoluteUri
     End Sub
 
-    Private Sub rdBtmProdotti_MouseMove(ByVal sender As System.Object, ByVal e As Windows.Forms.MouseEventArgs) Handles rdBtmProdotti.MouseMove
-        If rdBtmProdotti.IndexFromPoint(New Point(e.X, e.Y)) = 0 Then
+    Private Sub rdBtmProdotti_MouseMove(ByVal sender As System.Object, ByVal e As Windows.Forms.MouseEventArgs) Handles listProdotti.MouseMove
+        If listProdotti.IndexFromPoint(New Point(e.X, e.Y)) = 0 Then
             Cursor = Cursors.Hand
         End If
     End Sub

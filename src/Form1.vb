@@ -32,10 +32,7 @@ Partial Public Class Form1
     Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents InviaToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    ''' <summary>
-    ''' This is a ListBox; it has no checked state.
-    ''' </summary>
-    Friend WithEvents rdBtmProdotti As System.Windows.Forms.ListBox
+    Friend WithEvents listProdotti As System.Windows.Forms.ListBox
     Friend WithEvents btmNuovoProdotto As System.Windows.Forms.Button
 
     ''' <summary>

@@ -106,8 +106,8 @@ Public Class CatalogoTests
                        Assert.Equal("http://www.celiachia.it", .txtIndirizzo.Text)
                        .IndietroToolStripButton.PerformClick()
                        .HomeToolStripButton.PerformClick()
-                       .rdBtmProdotti.SelectedIndex = -1
-                       .rdBtmProdotti.SelectedIndex = 0
+                       .listProdotti.SelectedIndex = -1
+                       .listProdotti.SelectedIndex = 0
                        Assert.True(.data.Visible)
                        Assert.False(.Web.Visible)
                        Assert.False(.ToolStrip1.Visible)
