@@ -626,11 +626,11 @@ Partial Public Class Form1
 
 #Region "accesso ToolStrip Web"
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndietroToolStripButton.Click
+    Private Sub IndietroToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndietroToolStripButton.Click
         Web.GoBack()
     End Sub
 
-    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HomeToolStripButton.Click
+    Private Sub HomeToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HomeToolStripButton.Click
         Web.Navigate("http:\\www.celiachia.it")
     End Sub
 

@@ -11,7 +11,7 @@ Partial Public Class Form1
     ''' Deletes the selected order. The list and the drop-down items of the Aggiungi, Stampa and
     ''' Esporta menus share one index per order, so the same index is removed from each.
     ''' </summary>
-    Private Sub ApriToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EliminaToolStripButton.Click
+    Private Sub EliminaToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EliminaToolStripButton.Click
         If listFile.SelectedIndex = -1 Then
             Exit Sub
         Else
@@ -49,18 +49,18 @@ Partial Public Class Form1
         Cursor = Windows.Forms.Cursors.Default
     End Sub
 
-    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InviaToolStripButton.Click
+    Private Sub InviaToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InviaToolStripButton.Click
         Form7.listAllega.Text = ""
         Form7.ShowDialog()
     End Sub
 
-    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnteprimaDiStampaToolStripButton.Click
+    Private Sub AnteprimaDiStampaToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnteprimaDiStampaToolStripButton.Click
         Cursor = Cursors.WaitCursor
         localreport.ShowDialog()
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EsportaToolStripButton.Click
+    Private Sub EsportaToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EsportaToolStripButton.Click
         Dim indice As Int32 = listFile.SelectedIndex
         If indice = -1 Then
             Exit Sub
@@ -76,7 +76,7 @@ Partial Public Class Form1
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub TagliaToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OttieniInformazioniToolStripButton.Click
+    Private Sub OttieniInformazioniToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OttieniInformazioniToolStripButton.Click
         ' indiceProdotto is -1 when no product row is chosen. A click outside the rows sets it,
         ' and so does switching views.
         If indiceProdotto = -1 Then
@@ -190,11 +190,11 @@ Partial Public Class Form1
 
 #End Region
 
-    Private Sub rdBtmProdotti_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listProdotti.MouseLeave
+    Private Sub listProdotti_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listProdotti.MouseLeave
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub rdBtmProdotti_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles listProdotti.SelectedIndexChanged
+    Private Sub listProdotti_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles listProdotti.SelectedIndexChanged
         ' Only the first entry changes the flag, and this handler only ever sets it to True.
         If listProdotti.SelectedIndex = 0 Then
             prodotti = True
@@ -218,7 +218,7 @@ Partial Public Class Form1
         txtIndirizzo.Text = Web.Url.AbsoluteUri
     End Sub
 
-    Private Sub rdBtmProdotti_MouseMove(ByVal sender As System.Object, ByVal e As Windows.Forms.MouseEventArgs) Handles listProdotti.MouseMove
+    Private Sub listProdotti_MouseMove(ByVal sender As System.Object, ByVal e As Windows.Forms.MouseEventArgs) Handles listProdotti.MouseMove
         If listProdotti.IndexFromPoint(New Point(e.X, e.Y)) = 0 Then
             Cursor = Cursors.Hand
         End If
